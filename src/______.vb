@@ -45,6 +45,8 @@ Public Class コピー品判定
         Dim COPY_MENU_YEAR(7) As String
         Dim COPY_SHOP_ALL(7) As String
         Dim COPY_SHOP(7) As String
+        Dim CHECK_CNT As Integer
+        Dim COPY_JUDG(3) As String
 
         '非日本語ソフト用　GBメモリ書込処理
         If MENU_TITLE_ID(0) = "NPMENU" Or MENU_TITLE_ID(0) = "NP M-MENU" Then
@@ -68,8 +70,6 @@ Public Class コピー品判定
             ' Slot 0 is skipped, and an i of 0 or 1 lists nothing. Example: i = 3 lists slots 1
             ' and 2.
             For NUM = 1 To (i - 1)
-                Dim CHECK_CNT As Integer
-                Dim COPY_JUDG(3) As String
 
                 ' The slot's first byte, shown as a decimal number. For NUM = 2 the slot starts at
                 ' &H1C400.
@@ -186,8 +186,6 @@ Public Class コピー品判定
 ROM_OK:
         ' Every field below lies within the 256 bytes read under the hidden sector command; the
         ' last byte used is &H6D.
-        Dim CHECK_CNT As Integer
-        Dim COPY_JUDG(3) As String
 
         'クリアコマンド発行処理
         Call HIDDEN_SECTOR_READ_CMD()
