@@ -443,6 +443,86 @@ Partial Public Class Form1
 
 #End Region
 
+#Region "GBメモリ書換"
+
+    'セットしたROMを1Mbyteのイメージにまとめ、ブートセクターとフラッシュに書き込む
+    Private Sub Button_GBメモリ書換_Click(sender As Object, e As EventArgs) Handles Button_GBメモリ書換.Click
+
+        If Not GB_ROM_SET(0) Then
+            MsgBox("「menu/1」にROMファイルをセットして下さい。", MsgBoxStyle.Exclamation, "ファイルエラー")
+            Exit Sub
+        End If
+
+        DEVICE_READ_CMD()
+        GBM_ROM_READ(256)
+        FLASH_RESET_CMD()
+
+        If ReadData(0) <> &HC2 OrElse ReadData(1) <> &H89 Then
+            LIST_MSG("GBメモリカートリッジの認識ができません。")
+            LIST_COLOR(Color.Red)
+            LIST_MSG("カートリッジの端子を接点復活剤で綺麗にしてください。")
+            LIST_COLOR(Color.Red)
+            LIST_MSG("")
+            カセット交換ポート設定()
+            Exit Sub
+        End If
+
+        'ROMの無い所は&HFF、各ROMは前のROMのFブロック(128Kbyte)の合計の位置
+        Dim CUNT As Integer = 0
+        Dim ADDR As Integer = 0
+        ReDim GB_FILE_CONB(&HFFFFF)
+        For I As Integer = 0 To &HFFFFF
+            GB_FILE_CONB(I) = &HFF
+        Next
+        Do While CUNT <= 7 AndAlso GB_ROM_SET(CUNT)
+            Array.Copy(GB_ROM_FILE(CUNT), 0, GB_FILE_CONB, ADDR, GB_ROM_FILE(CUNT).Length)
+            ADDR += Hidden_Sector(CUNT, 1) * &H20000
+            CUNT += 1
+        Loop
+
+        If CUNT > 1 Then
+            マルチメニュー(CUNT)
+        End If
+        隠しセクター(CUNT)
+
+        If メニュー保存 Then
+            ファイル保存(GB_FILE_CONB, GB_ROM_TITLE(0), "GBファイル|*.gb")
+            カセット交換ポート設定()
+            Exit Sub
+        End If
+
+        書込中SW = 1
+        ボタンイネーブル(False)
+        For I As Integer = 0 To 4
+            CRC判定(I) = True
+        Next
+        LIST_MSG("■GBメモリ 書換開始")
+        LIST_MSG("")
+        LIST_MSG("No    SECTOR 処理内容")
+        Application.DoEvents()
+
+        WriteData = Hidden_Sector_file.Clone()
+        HIDDEN_SECTOR_ERASE("01", "02", "08")
+        HIDDEN_SECTOR_WRITE("03", "04", "08")
+
+        WriteData = GB_FILE_CONB.Clone()
+        FLASH_ERASE("05", "06", "08")
+        FLASH_WRITE("07", "08", "08")
+
+        LIST_MSG("")
+        書き換えCRC判定("正常に書き換えられました")
+        LIST_MSG("")
+        LIST_MSG("■GBメモリ 書換完了")
+        LIST_MSG("")
+        書込中SW = 0
+        ボタンイネーブル(True)
+
+        カセット交換ポート設定()
+
+    End Sub
+
+#End Region
+
 #Region "書換後のCRC判定"
 
     '書き換えCRC判定
