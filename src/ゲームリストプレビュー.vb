@@ -9,6 +9,7 @@ Public Class ゲームリストプレビュー
     Private Sub ゲームリストプレビュー_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim 色() As Color = {Color.White, Color.Silver, Color.Gray, Color.Black}
         Dim 行 As Integer = 0
+        Graphics.FromImage(画像).Clear(Color.White)
         For Each TB As TextBox In New TextBox() {Form1.TextBox_bitmap1, Form1.TextBox_bitmap2, Form1.TextBox_bitmap3,
                 Form1.TextBox_bitmap4, Form1.TextBox_bitmap5, Form1.TextBox_bitmap6, Form1.TextBox_bitmap7}
             If TB.Text = "" Then Continue For
