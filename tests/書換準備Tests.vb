@@ -82,6 +82,18 @@ Public Class 書換準備Tests
     End Sub
 
     <Fact>
+    Sub 特殊MBCは特殊MBC1のカートリッジとバンク構成を表示する()
+        Dim F As Form1 = 起動()
+        実行(F, "MBCToolStripMenuItem_Click")
+        Dim LV As ListView = Application.OpenForms.OfType(Of 特殊MBC)().Single().Controls.OfType(Of ListView)().Single()
+        Assert.Equal(10, LV.Items.Count)
+        Assert.Equal("[BANK:4-4]", LV.Items(1).SubItems(1).Text)
+        Assert.Equal("[BANK:2-2-2-2]", LV.Items(3).SubItems(1).Text)
+        Assert.Equal("通常", LV.Items(9).SubItems(1).Text)
+        LV.FindForm().Close()
+    End Sub
+
+    <Fact>
     Sub GBビットマップは128x8のBMPを16タイルに変換する()
         起動()
         Dim BMP(62 + 128 - 1) As Byte
