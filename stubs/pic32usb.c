@@ -183,16 +183,16 @@ static void plain_reset(void)
     acc_latch = 0; acc_x = acc_y = 0x8000;
 }
 
-/* EEPROM word i = ram[2i] (high byte) and ram[2i+1] (low byte) */
+/* EEPROM word i = ram[2i] (low byte) and ram[2i+1] (high byte), as emulators keep MBC7 saves */
 static int ee_words(void) { return (int)ram_size / 2; }
 static void ee_put(int w, int v)
 {
     w %= ee_words();
-    ram[2 * w] = v >> 8;
-    ram[2 * w + 1] = v & 0xFF;
+    ram[2 * w] = v & 0xFF;
+    ram[2 * w + 1] = v >> 8;
     dirty = 1;
 }
-static int ee_get(int w) { w %= ee_words(); return ram[2 * w] << 8 | ram[2 * w + 1]; }
+static int ee_get(int w) { w %= ee_words(); return ram[2 * w + 1] << 8 | ram[2 * w]; }
 
 /* states: 0 waiting for the start bit, 1 taking opcode + address (10 bits), 2 sending read data,
  * 3 taking 16 write data bits, 4 done (ignores further clocks until CS falls) */
@@ -298,7 +298,7 @@ static uint8_t plain_read(uint16_t addr)
     case MBC2:
         return ram_en ? (ram[addr & 0x1FF] | 0xF0) : 0xFF;
     case MBC3:
-        c = ram_en && ram_bank < 4 ? ram_cell(ram_bank, addr - 0xA000) : NULL; break;
+        c = ram_en && ram_bank < 8 ? ram_cell(ram_bank, addr - 0xA000) : NULL; break;
     case MBC7:
         return mbc7_read(addr);
     case HUC1:
@@ -327,7 +327,7 @@ static void plain_write(uint16_t addr, uint8_t v)
         case ROMONLY: ram_store(ram_cell(0, addr - 0xA000), v); break;
         case MBC1: if (ram_en) ram_store(ram_cell(mode ? bank_hi : 0, addr - 0xA000), v); break;
         case MBC2: if (ram_en) { ram[addr & 0x1FF] = v & 0x0F; dirty = 1; } break;
-        case MBC3: if (ram_en && ram_bank < 4) ram_store(ram_cell(ram_bank, addr - 0xA000), v); break;
+        case MBC3: if (ram_en && ram_bank < 8) ram_store(ram_cell(ram_bank, addr - 0xA000), v); break;
         case MBC5: if (ram_en) ram_store(ram_cell(ram_bank, addr - 0xA000), v); break;
         case MBC7: mbc7_write(addr, v); break;
         case HUC1: if (ram_en != 0x0E) ram_store(ram_cell(ram_bank, addr - 0xA000), v); break;
