@@ -400,6 +400,7 @@ const mapper_t *plain_init(const char *path, uint8_t *img, size_t size)
     uint8_t type = size > 0x147 ? img[0x147] : 0, rs = size > 0x149 ? img[0x149] : 0;
     size_t n = 0x8000;
     while (n < size) n <<= 1;
+    free(rom); free(ram); free((char *)p_path);
     rom = realloc(img, n);
     memset(rom + size, 0xFF, n - size);
     rom_size = n;
