@@ -1,18 +1,90 @@
 ''' <summary>
 ''' MMM01カートリッジのROM吸い出しとセーブデータ読書。
+''' リセット直後（マップ前）はROMの最後の32KB（メニューとヘッダ）が$0000-$7FFFに見える。
+''' マップ前に書いた設定は$0000のbit6（マップ）で確定し、その後はMBC1のようにバンク切替する。
+'''   $0000-$1FFF bit3-0 RAMイネーブル($0A) bit5-4 RAMバンクマスク bit6 マップ
+'''   $2000-$3FFF bit4-0 ROMバンク下位 bit6-5 ROMバンク中位（ROMスタートブロック、マップ前のみ）
+'''   $4000-$5FFF bit1-0 RAMバンク下位 bit3-2 RAMバンク上位（RAMスタートブロック、マップ前のみ）
+'''               bit5-4 ROMバンク上位（マップ前のみ）
+'''   $6000-$7FFF bit5-2 ROMバンクマスク（ブロックサイズ、マップ前のみ）
 ''' </summary>
 Module Module_MMM01
 
+    'ROM全体をバンク順にReadDataへ（ヘッダの32KBは最後）。進行状況はログの最後の行、呼び出し側が削除する。
     Sub MMM01_ROM_READ(ByVal ROM_SIZE As Integer)
-        Throw New NotImplementedException("MMM01")
+        Dim BANK_CNT As Integer = ROM_SIZE \ &H4000
+        Dim BUF(&H3FFF) As Byte
+        ReDim ReadData(ROM_SIZE - 1)
+
+        LIST_MSG("ROM：0/" & CStr(BANK_CNT) & "バンク")
+        プログレスバー設定1(0, BANK_CNT)
+
+        For BANK As Integer = 0 To BANK_CNT - 1
+            If (BANK And &H1F) = 0 Then
+                '512KB(32バンク)毎にリセットし、中位・上位ビットをスタートブロックにしてマップ
+                カメレオン初期設定()
+                One_Command(&H2000, ((BANK >> 5) And 3) << 5, 7, 15)
+                One_Command(&H4000, ((BANK >> 7) And 3) << 4, 7, 15)
+                One_Command(&H6000, &H0, 7, 15)
+                One_Command(&H0, &H40, 7, 15)
+                'ブロックの先頭バンクは$0000-$3FFFに見える
+                カメレオン入出力ポート設定(&HFE)
+                カメレオン制御ポート設定(11)
+                データ読取(BUF, &H0, &H4000)
+            Else
+                カメレオン入出力ポート設定(&HFF)
+                カメレオン制御ポート設定(15)
+                One_Command(&H2000, BANK And &H1F, 7, 15)
+                カメレオン入出力ポート設定(&HFE)
+                カメレオン制御ポート設定(11)
+                データ読取(BUF, &H4000, &H4000)
+            End If
+            Array.Copy(BUF, 0, ReadData, BANK * &H4000, &H4000)
+
+            LIST1.Items(LIST1.Items.Count - 1).Text = "ROM：" & CStr(BANK + 1) & "/" & CStr(BANK_CNT) & "バンク"
+            プログレスバー設定2(1)
+        Next
+
+        プログレスバー設定3()
     End Sub
 
+    'セーブRAMをReadDataへ。マップ前はRAMバンクの4ビット（下位と上位）を$4000に書ける。
     Sub MMM01_SRAM_READ(ByVal SRAM_SIZE As Integer)
-        Throw New NotImplementedException("MMM01")
+        Dim 長さ As Integer = Math.Min(SRAM_SIZE, &H2000)
+        Dim BUF(長さ - 1) As Byte
+        ReDim ReadData(SRAM_SIZE - 1)
+
+        カメレオン初期設定()
+        One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
+
+        For BANK As Integer = 0 To (SRAM_SIZE - 1) \ &H2000
+            カメレオン入出力ポート設定(&HFF)
+            カメレオン制御ポート設定(15)
+            One_Command(&H4000, BANK, 7, 15)
+            カメレオン入出力ポート設定(&HFE)
+            カメレオン制御ポート設定(9)
+            データ読取(BUF, &HA000, 長さ)
+            Array.Copy(BUF, 0, ReadData, BANK * &H2000, 長さ)
+        Next
+
+        カメレオン入出力ポート設定(&HFF)
+        カメレオン制御ポート設定(15)
+        One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
     End Sub
 
+    'WriteDataをセーブRAMへ
     Sub MMM01_SRAM_WRITE(ByVal SRAM_SIZE As Integer)
-        Throw New NotImplementedException("MMM01")
+        カメレオン初期設定()
+        One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
+
+        For I As Integer = 0 To SRAM_SIZE - 1
+            If (I And &H1FFF) = 0 Then
+                One_Command(&H4000, I >> 13, 7, 15)
+            End If
+            One_Command(&HA000 + (I And &H1FFF), WriteData(I), 5, 15)
+        Next
+
+        One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
     End Sub
 
 End Module

@@ -71,9 +71,12 @@ Public Module テスト共通
             If T.Name = "MessageBoxForm" Then
                 表示メッセージ.Add(CStr(値(FRM, "msgbox_text")))
                 Dim A As String = If(答え.Count > 0, 答え.Dequeue(), "OK")
+                Dim 押した As Boolean = False
                 For Each B As Button In CType(値(FRM, "buttons"), Button())
-                    If B IsNot Nothing AndAlso B.Text = A Then B.PerformClick()
+                    If B IsNot Nothing AndAlso B.Text = A Then B.PerformClick() : 押した = True
                 Next
+                '答えのボタンが無い（OKのないYes/Noなど）ときは閉じる（テストが止まらないように）
+                If Not 押した Then FRM.Close()
             ElseIf T.Name = "DialogForm" Then
                 Dim D As Object = 値(FRM, "owner")
                 Dim A As String = If(答え.Count > 0, 答え.Dequeue(), "Cancel")
