@@ -177,6 +177,32 @@ Public Class リーダーTests
         SAV = SAV.Select(Function(B) CByte(B Or &HF0)).ToArray()
         Assert.Equal(CRC計算(SAV, 0, &H1FF), D.Label_R_CRC.Text)
         Assert.Equal("200", D.TextBox_SIZE_ROMREAD.Text)
+        切断(F)
+        'MMM01：起動時は最後の32Kbyte、$3FFFでバンク、$1FFFで割り当て、RESETで戻る
+        ROM = ROM作成(&HB, 3, 0, "MMM01")
+        Array.Copy(ROM, &H100, ROM, &H38100, &H50)
+        接続(F, 一時ファイル("mmm01.gb", ROM))
+        D.TextBox_SIZE_ROMREAD.Text = "100"
+        D.RadioButton_CMT0B.Checked = True
+        D.TextBox_MMM01_2000.Text = "05"
+        実行(D, "Button1_Click")
+        D.TextBox_MMM01_0000.Text = "40"
+        実行(D, "Button4_Click")
+        For Each 例 In {New With {.ADDR = 1, .位置 = &H14000}, New With {.ADDR = 0, .位置 = &H0}, New With {.ADDR = 0, .位置 = &H38000}}
+            If 例.位置 = &H38000 Then 実行(D, "Button5_Click")
+            D.ComboBox_ADDR.SelectedIndex = 例.ADDR
+            実行(D, "Button_ROM読込_Click")
+            Assert.Equal(CRC計算(ROM, 例.位置, 例.位置 + &HFF), D.Label_R_CRC.Text)
+        Next
+        切断(F)
+        'MBC6：$2000で$4000側の8Kbyteバンク
+        ROM = ROM作成(&H20, 3, 0, "MBC6")
+        接続(F, 一時ファイル("mbc6.gb", ROM))
+        D.TextBox_MBC6_2000.Text = "03"
+        実行(D, "Button_MBC6_2000_Click")
+        D.ComboBox_ADDR.SelectedIndex = 1
+        実行(D, "Button_ROM読込_Click")
+        Assert.Equal(CRC計算(ROM, &H6000, &H60FF), D.Label_R_CRC.Text)
         D.Close()
     End Sub
 
