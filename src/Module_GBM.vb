@@ -172,11 +172,12 @@ Module Module_GBM
     Sub HIDDEN_SECTOR_WRITE(ByVal NO1 As String, ByVal NO2 As String, ByVal NO_MAX As String)
         処理行(NO1, NO_MAX, "BOOT", "ブートセクター：書込")
         フラッシュ開始()
-        フラッシュコマンド(&HE0)
         For I As Integer = 0 To 255
-            If WriteData(I) <> &HFF Then CMD_0F(0, I, WriteData(I))
+            If WriteData(I) <> &HFF Then
+                フラッシュコマンド(&HE0)
+                CMD_0F(0, I, WriteData(I))
+            End If
         Next
-        CMD_0F(0, 0, &HF0)
         フラッシュ終了()
         隠しセクター読込()
         CRC判定(1) = 確認行(NO2, NO_MAX, "BOOT", "ブートセクター：書込確認 CRC32",

@@ -174,14 +174,10 @@ Module Module_MBC6
     'WriteDataの256バイトを隠しセクターへ書込
     Sub MBC6_FL_HIDDEN_WRITE()
         フラッシュ設定(1)
-        フラッシュコマンド(&HE0)            '隠しセクター書込モード
-
-        One_Command(&H2000, &H0, 7, 15)
         For I As Integer = 0 To 255
+            フラッシュコマンド(&HE0)        '隠しセクター1バイト書込
             One_Command(&H4000 + I, WriteData(I), 7, 15)
         Next
-
-        One_Command(&H4000, &HF0, 7, 15)
         フラッシュ設定(0)
     End Sub
 

@@ -5,14 +5,13 @@
  */
 #include "cart.h"
 
-enum { ARRAY, ID, HIDDEN_READ, HIDDEN_PROGRAM };
+enum { ARRAY, ID, HIDDEN_READ };
 
 uint8_t flash_read(flash_t *f, uint32_t addr)
 {
     switch (f->mode) {
     case ID: return (addr & 1) ? f->device : f->maker;
-    case HIDDEN_READ:
-    case HIDDEN_PROGRAM: return f->hidden[addr & 0xFF];
+    case HIDDEN_READ: return f->hidden[addr & 0xFF];
     default: return f->data[addr % f->size];
     }
 }
@@ -25,13 +24,14 @@ void flash_write(flash_t *f, uint32_t addr, uint8_t data)
         f->state = 0;
         return;
     }
-    if (data == 0xF0) {                        /* reset to array read */
-        f->mode = ARRAY;
+    if (f->state == 7) {                       /* E0: program one byte of the hidden sector */
+        f->hidden[addr & 0xFF] &= data;
         f->state = 0;
         return;
     }
-    if (f->mode == HIDDEN_PROGRAM) {
-        f->hidden[addr & 0xFF] &= data;
+    if (data == 0xF0) {                        /* reset to array read */
+        f->mode = ARRAY;
+        f->state = 0;
         return;
     }
     switch (f->state) {
@@ -42,7 +42,7 @@ void flash_write(flash_t *f, uint32_t addr, uint8_t data)
         if (a != 0x555) return;
         if (data == 0x90) f->mode = ID;
         else if (data == 0x77) f->mode = HIDDEN_READ;
-        else if (data == 0xE0) f->mode = HIDDEN_PROGRAM;
+        else if (data == 0xE0) f->state = 7;
         else if (data == 0xA0) f->state = 6;
         else if (data == 0x80) f->state = 3;
         return;

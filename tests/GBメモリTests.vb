@@ -187,7 +187,7 @@ Public Class GBメモリTests
         Assert.Contains("メーカー(C2)：C2", L)
         Assert.Contains("デバイス(89)：89", L)
         Assert.Contains(L, Function(X) X.StartsWith("000000 : A8 00 00 2D 04 00 A9 8C 04 FF "))
-        Dim H As Byte() = Enumerable.Range(0, 256).Select(Function(I) CByte(I \ 2)).ToArray()
+        Dim H As Byte() = Enumerable.Range(0, 256).Select(Function(I) CByte(255 - I)).ToArray()
         応答(一時ファイル("boot.bin", H))
         実行(F, "デバッグ_ブートセクター書込100_Click")
         Assert.Equal({"01/04 BOOT   ブートセクター：イレース", "02/04 BOOT   ブートセクター：イレース確認 [OK]",

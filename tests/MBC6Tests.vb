@@ -128,7 +128,7 @@ Public Class MBC6Tests
         実行(F, "デバッグ_MBC6フラッシュ隠しセクター読込_Click")
         Assert.Contains("000000 : 00 03 06 09 0C 0F 12 15 18 1B 1E 21 24 27 2A 2D : ...........!$'*-", ログ(F))
         実行(F, "デバッグ_MBC6フラッシュ隠しセクターイレース_Click")
-        Dim W As Byte() = Enumerable.Range(0, 256).Select(Function(I) CByte((I * 7 + 1) And &H7F)).ToArray()
+        Dim W As Byte() = Enumerable.Range(0, 256).Select(Function(I) CByte((I * 7 + 1) And &HFF)).ToArray()
         応答(一時ファイル("h.bin", W))
         実行(F, "デバッグ_MBC6フラッシュ隠しセクター書込み_Click")
         Assert.Contains("FLASH：書込完了 [CRC32一致]", ログ(F))
