@@ -9,22 +9,6 @@ Module Module_GB
 
 #Region "バス操作"
 
-    'マッパーのレジスタへ書込（/WR）
-    Sub MBC書込(ByVal ADDR As Integer, ByVal DATA As Integer)
-        One_Command(ADDR, DATA, 7, 15)
-    End Sub
-
-    'ADDRからSIZEバイトを制御値CTL（11:ROM 9:RAM）で読み、ReadData(POS)から入れる
-    Sub バス読込(ByVal POS As Integer, ByVal ADDR As Integer, ByVal SIZE As Integer, ByVal CTL As Integer)
-        Dim BUF(SIZE - 1) As Byte
-        カメレオン入出力ポート設定(&HFE)
-        カメレオン制御ポート設定(CTL)
-        データ読取(BUF, ADDR, SIZE)
-        カメレオン制御ポート設定(15)
-        カメレオン入出力ポート設定(&HFF)
-        Array.Copy(BUF, 0, ReadData, POS, SIZE)
-    End Sub
-
     '吸い出しの進み具合をログの最終行に（呼び出し側が最後に削除する）
     Sub 進捗行(ByVal 済 As Integer, ByVal 全体 As Integer)
         LIST1.Items(LIST1.Items.Count - 1).Text = "ROM：" & CStr(済 \ 1024) & "/" & CStr(全体 \ 1024) & "Kbyte"

@@ -10,43 +10,39 @@ Module Module_GBM
 
 #Region "マッパーのコマンド"
 
-    Sub マッパー書込(ByVal ADDR As Integer, ByVal DATA As Integer)
-        One_Command(ADDR, DATA, 7, 15)
-    End Sub
-
     'ポート開放（$0121=$AA $0122=$55）
     Sub CMD_09()
         カメレオン入出力ポート設定(&HFF)
         カメレオン制御ポート設定(15)
-        マッパー書込(&H120, &H9)
-        マッパー書込(&H121, &HAA)
-        マッパー書込(&H122, &H55)
-        マッパー書込(&H13F, &HA5)
+        MBC書込(&H120, &H9)
+        MBC書込(&H121, &HAA)
+        MBC書込(&H122, &H55)
+        MBC書込(&H13F, &HA5)
     End Sub
 
     'フラッシュ書込許可（$0125=$62 $0126=$04）
     Sub CMD_0A()
-        マッパー書込(&H120, &HA)
-        マッパー書込(&H125, &H62)
-        マッパー書込(&H126, &H4)
-        マッパー書込(&H13F, &HA5)
+        MBC書込(&H120, &HA)
+        MBC書込(&H125, &H62)
+        MBC書込(&H126, &H4)
+        MBC書込(&H13F, &HA5)
     End Sub
 
     '04:フラッシュとSRAMの全体をMBC5として割当 08:ポート終了 10/11:フラッシュ書込線ON/OFF C0+n:隠しセクターの表n番を割当
     Sub CMD(ByVal COMMAND As Byte)
         カメレオン入出力ポート設定(&HFF)
         カメレオン制御ポート設定(15)
-        マッパー書込(&H120, COMMAND)
-        マッパー書込(&H13F, &HA5)
+        MBC書込(&H120, COMMAND)
+        MBC書込(&H13F, &HA5)
     End Sub
 
     'フラッシュへのバスサイクル1回（DATA1:アドレス上位 DATA2:アドレス下位 DATA3:データ）
     Sub CMD_0F(ByVal DATA1 As Integer, ByVal DATA2 As Integer, ByVal DATA3 As Integer)
-        マッパー書込(&H120, &HF)
-        マッパー書込(&H125, DATA1)
-        マッパー書込(&H126, DATA2)
-        マッパー書込(&H127, DATA3)
-        マッパー書込(&H13F, &HA5)
+        MBC書込(&H120, &HF)
+        MBC書込(&H125, DATA1)
+        MBC書込(&H126, DATA2)
+        MBC書込(&H127, DATA3)
+        MBC書込(&H13F, &HA5)
     End Sub
 
 #End Region
@@ -101,28 +97,21 @@ Module Module_GBM
     Sub GBM_ROM_READ(ByVal SIZE As Integer)
         ReDim ReadData(SIZE - 1)
         For POS As Integer = 0 To SIZE - 1 Step &H4000
-            Dim LEN As Integer = Math.Min(&H4000, SIZE - POS)
-            Dim BUF(LEN - 1) As Byte
             Dim ADDR As Integer = 0
             If POS > 0 Then
                 バンク設定(POS >> 14)
                 ADDR = &H4000
             End If
-            カメレオン入出力ポート設定(&HFE)
-            カメレオン制御ポート設定(11)
-            データ読取(BUF, ADDR, LEN)
-            Array.Copy(BUF, 0, ReadData, POS, LEN)
+            バス読込(POS, ADDR, Math.Min(&H4000, SIZE - POS), 11)
         Next
-        カメレオン制御ポート設定(15)
-        カメレオン入出力ポート設定(&HFF)
     End Sub
 
     'ROMバンク（MBC5：$2000下位8ビット、$3000ビット8）
     Sub バンク設定(ByVal NO As Integer)
         カメレオン入出力ポート設定(&HFF)
         カメレオン制御ポート設定(15)
-        マッパー書込(&H2000, NO And &HFF)
-        マッパー書込(&H3000, NO >> 8)
+        MBC書込(&H2000, NO And &HFF)
+        MBC書込(&H3000, NO >> 8)
     End Sub
 
     'フラッシュ全体（1Mbyte）をSIZEバイト読込

@@ -11,7 +11,6 @@ Module Module_MBC6
     'ROMの時は進行状況をログの最後の行に出す（呼び出し側が削除する）。
     Sub MBC6_ROM_READ(ByVal SIZE As Integer, ByVal ROM As Boolean)
         Dim BANK_CNT As Integer = SIZE \ &H2000
-        Dim BUF(&H3FFF) As Byte
         ReDim ReadData(SIZE - 1)
 
         カメレオン入出力ポート設定(&HFF)
@@ -26,14 +25,9 @@ Module Module_MBC6
         プログレスバー設定1(0, BANK_CNT)
 
         For BANK As Integer = 0 To BANK_CNT - 1 Step 2
-            カメレオン入出力ポート設定(&HFF)
-            カメレオン制御ポート設定(15)
             One_Command(&H2000, BANK, 7, 15)
             One_Command(&H3000, BANK + 1, 7, 15)
-            カメレオン入出力ポート設定(&HFE)
-            カメレオン制御ポート設定(11)
-            データ読取(BUF, &H4000, &H4000)
-            Array.Copy(BUF, 0, ReadData, BANK * &H2000, &H4000)
+            バス読込(BANK * &H2000, &H4000, &H4000, 11)
 
             If ROM = True Then
                 LIST1.Items(LIST1.Items.Count - 1).Text = "ROM：" & CStr(BANK + 2) & "/" & CStr(BANK_CNT) & "バンク"
@@ -41,8 +35,6 @@ Module Module_MBC6
             プログレスバー設定2(2)
         Next
 
-        カメレオン入出力ポート設定(&HFF)
-        カメレオン制御ポート設定(15)
         If ROM = False Then
             フラッシュ設定(0)
         End If
@@ -51,7 +43,6 @@ Module Module_MBC6
 
     'SRAMをReadDataへ（RAMバンクA・Bで4KBずつ）
     Sub MBC6_SRAM_READ(ByVal SRAM_SIZE As Integer)
-        Dim BUF(&H1FFF) As Byte
         ReDim ReadData(SRAM_SIZE - 1)
 
         カメレオン入出力ポート設定(&HFF)
@@ -59,18 +50,11 @@ Module Module_MBC6
         One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
 
         For BANK As Integer = 0 To SRAM_SIZE \ &H1000 - 1 Step 2
-            カメレオン入出力ポート設定(&HFF)
-            カメレオン制御ポート設定(15)
             One_Command(&H400, BANK, 7, 15)
             One_Command(&H800, BANK + 1, 7, 15)
-            カメレオン入出力ポート設定(&HFE)
-            カメレオン制御ポート設定(9)
-            データ読取(BUF, &HA000, &H2000)
-            Array.Copy(BUF, 0, ReadData, BANK * &H1000, &H2000)
+            バス読込(BANK * &H1000, &HA000, &H2000, 9)
         Next
 
-        カメレオン入出力ポート設定(&HFF)
-        カメレオン制御ポート設定(15)
         One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
     End Sub
 
@@ -93,20 +77,15 @@ Module Module_MBC6
     'フラッシュのID（メーカー、デバイス）をReadData(0),(1)へ。
     'フラッシュ有効・書込許可のまま戻る（呼び出し側が$0C00、$1000の順に0を書いて解除する）。
     Sub MBC6_FL_DEVICE()
-        Dim BUF(1) As Byte
+        ReDim ReadData(1)
 
         フラッシュ設定(1)
         フラッシュコマンド(&H90)            'IDモード
 
         One_Command(&H2000, &H0, 7, 15)
-        カメレオン入出力ポート設定(&HFE)
-        カメレオン制御ポート設定(11)
-        データ読取(BUF, &H4000, 2)
-        カメレオン入出力ポート設定(&HFF)
-        カメレオン制御ポート設定(15)
+        バス読込(0, &H4000, 2, 11)
 
         One_Command(&H4000, &HF0, 7, 15)    'リセット（読出しモード）
-        ReadData = BUF
     End Sub
 
     'チップイレースしてからWriteDataのSIZEバイトを1バイトずつ書込（データはバンクBで書く）
@@ -152,11 +131,7 @@ Module Module_MBC6
         フラッシュコマンド(&H77)            '隠しセクター読出しモード
 
         One_Command(&H2000, &H0, 7, 15)
-        カメレオン入出力ポート設定(&HFE)
-        カメレオン制御ポート設定(11)
-        データ読取(ReadData, &H4000, 256)
-        カメレオン入出力ポート設定(&HFF)
-        カメレオン制御ポート設定(15)
+        バス読込(0, &H4000, 256, 11)
 
         One_Command(&H4000, &HF0, 7, 15)
         フラッシュ設定(0)

@@ -13,7 +13,6 @@ Module Module_MMM01
     'ROM全体をバンク順にReadDataへ（ヘッダの32KBは最後）。進行状況はログの最後の行、呼び出し側が削除する。
     Sub MMM01_ROM_READ(ByVal ROM_SIZE As Integer)
         Dim BANK_CNT As Integer = ROM_SIZE \ &H4000
-        Dim BUF(&H3FFF) As Byte
         ReDim ReadData(ROM_SIZE - 1)
 
         LIST_MSG("ROM：0/" & CStr(BANK_CNT) & "バンク")
@@ -28,18 +27,11 @@ Module Module_MMM01
                 One_Command(&H6000, &H0, 7, 15)
                 One_Command(&H0, &H40, 7, 15)
                 'ブロックの先頭バンクは$0000-$3FFFに見える
-                カメレオン入出力ポート設定(&HFE)
-                カメレオン制御ポート設定(11)
-                データ読取(BUF, &H0, &H4000)
+                バス読込(BANK * &H4000, &H0, &H4000, 11)
             Else
-                カメレオン入出力ポート設定(&HFF)
-                カメレオン制御ポート設定(15)
                 One_Command(&H2000, BANK And &H1F, 7, 15)
-                カメレオン入出力ポート設定(&HFE)
-                カメレオン制御ポート設定(11)
-                データ読取(BUF, &H4000, &H4000)
+                バス読込(BANK * &H4000, &H4000, &H4000, 11)
             End If
-            Array.Copy(BUF, 0, ReadData, BANK * &H4000, &H4000)
 
             LIST1.Items(LIST1.Items.Count - 1).Text = "ROM：" & CStr(BANK + 1) & "/" & CStr(BANK_CNT) & "バンク"
             プログレスバー設定2(1)
@@ -50,25 +42,16 @@ Module Module_MMM01
 
     'セーブRAMをReadDataへ。マップ前はRAMバンクの4ビット（下位と上位）を$4000に書ける。
     Sub MMM01_SRAM_READ(ByVal SRAM_SIZE As Integer)
-        Dim 長さ As Integer = Math.Min(SRAM_SIZE, &H2000)
-        Dim BUF(長さ - 1) As Byte
         ReDim ReadData(SRAM_SIZE - 1)
 
         カメレオン初期設定()
         One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
 
         For BANK As Integer = 0 To (SRAM_SIZE - 1) \ &H2000
-            カメレオン入出力ポート設定(&HFF)
-            カメレオン制御ポート設定(15)
             One_Command(&H4000, BANK, 7, 15)
-            カメレオン入出力ポート設定(&HFE)
-            カメレオン制御ポート設定(9)
-            データ読取(BUF, &HA000, 長さ)
-            Array.Copy(BUF, 0, ReadData, BANK * &H2000, 長さ)
+            バス読込(BANK * &H2000, &HA000, Math.Min(SRAM_SIZE, &H2000), 9)
         Next
 
-        カメレオン入出力ポート設定(&HFF)
-        カメレオン制御ポート設定(15)
         One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
     End Sub
 

@@ -43,6 +43,22 @@ Module Module_USB
         DLL_USB_READ(CUSB_HANDLE, BUF, ADDR, SIZE)
     End Sub
 
+    'マッパーのレジスタへ書込（/WR）
+    Sub MBC書込(ByVal ADDR As Integer, ByVal DATA As Integer)
+        One_Command(ADDR, DATA, 7, 15)
+    End Sub
+
+    'ADDRからSIZEバイトを制御値CTL（11:ROM 9:RAM）で読み、ReadData(POS)から入れる
+    Sub バス読込(ByVal POS As Integer, ByVal ADDR As Integer, ByVal SIZE As Integer, ByVal CTL As Integer)
+        Dim BUF(SIZE - 1) As Byte
+        カメレオン入出力ポート設定(&HFE)
+        カメレオン制御ポート設定(CTL)
+        データ読取(BUF, ADDR, SIZE)
+        カメレオン制御ポート設定(15)
+        カメレオン入出力ポート設定(&HFF)
+        Array.Copy(BUF, 0, ReadData, POS, SIZE)
+    End Sub
+
     'カセット交換できるように全ての線を解除
     Sub カセット交換ポート設定()
         カメレオン入出力ポート設定(&HFE)
