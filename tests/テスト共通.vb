@@ -122,14 +122,19 @@ Public Module テスト共通
             H = H - ROM(I) - 1
         Next
         ROM(&H14D) = CByte(H And &HFF)
+        全体サム(ROM)
+        Return ROM
+    End Function
+
+    'グローバルチェックサム($014E～$014F)
+    Sub 全体サム(ByVal ROM As Byte())
         Dim S As Integer = 0
         For I As Integer = 0 To ROM.Length - 1
             If I <> &H14E AndAlso I <> &H14F Then S += ROM(I)
         Next
         ROM(&H14E) = CByte((S >> 8) And &HFF)
         ROM(&H14F) = CByte(S And &HFF)
-        Return ROM
-    End Function
+    End Sub
 
     Function 一時ファイル(ByVal 名前 As String, ByVal データ As Byte()) As String
         Dim D As String = Path.Combine(Path.GetTempPath(), "gbtest", Guid.NewGuid().ToString("N"))

@@ -70,12 +70,7 @@ Public Class リーダーTests
         Dim F As Form1 = 起動()
         Dim ROM As Byte() = ROM作成(&H1, 5, 0, "MOMOCOL")
         Array.Copy(ROM, &H104, ROM, &H40104, &H30)
-        Dim S As Integer = 0
-        For I As Integer = 0 To ROM.Length - 1
-            If I <> &H14E AndAlso I <> &H14F Then S += ROM(I)
-        Next
-        ROM(&H14E) = CByte((S >> 8) And &HFF)
-        ROM(&H14F) = CByte(S And &HFF)
+        全体サム(ROM)
         Dim P As String = 一時ファイル("multi.gb", ROM)
         接続(F, P)
         実行(F, "Button_MBC17_ROM情報取得_Click")
