@@ -4,7 +4,7 @@
 set -e
 cd "$(dirname "$0")/.."
 mkdir -p stubs/bin
-ls stubs/*.c >/dev/null 2>&1 && gcc -shared -fPIC -O2 -o stubs/bin/libPIC32USB.so stubs/*.c
+gcc -shared -fPIC -O2 -o stubs/bin/libPIC32USB.so stubs/*.c
 dotnet build tests/GB.Tests.vbproj -nologo -v q
 export LD_LIBRARY_PATH="$PWD/stubs/bin${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}" MONO_IOMAP=all
 runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
