@@ -40,34 +40,16 @@ Module Module_MMM01
         プログレスバー設定3()
     End Sub
 
-    'セーブRAMをReadDataへ。マップ前はRAMバンクの4ビット（下位と上位）を$4000に書ける。
+    'セーブRAMをReadDataへ。マップ前（リセット直後）はRAMバンクの4ビット（下位と上位）を$4000に書ける。
     Sub MMM01_SRAM_READ(ByVal SRAM_SIZE As Integer)
-        ReDim ReadData(SRAM_SIZE - 1)
-
         カメレオン初期設定()
-        One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
-
-        For BANK As Integer = 0 To (SRAM_SIZE - 1) \ &H2000
-            One_Command(&H4000, BANK, 7, 15)
-            バス読込(BANK * &H2000, &HA000, Math.Min(SRAM_SIZE, &H2000), 9)
-        Next
-
-        One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
+        GBM_SRAM_READ(10, SRAM_SIZE, False)
     End Sub
 
     'WriteDataをセーブRAMへ
     Sub MMM01_SRAM_WRITE(ByVal SRAM_SIZE As Integer)
         カメレオン初期設定()
-        One_Command(&H0, &HA, 7, 15)        'RAMイネーブル
-
-        For I As Integer = 0 To SRAM_SIZE - 1
-            If (I And &H1FFF) = 0 Then
-                One_Command(&H4000, I >> 13, 7, 15)
-            End If
-            One_Command(&HA000 + (I And &H1FFF), WriteData(I), 5, 15)
-        Next
-
-        One_Command(&H0, &H0, 7, 15)        'RAMディセーブル
+        GBM_SRAM_WRITE(10, SRAM_SIZE, 2, False)
     End Sub
 
 End Module
