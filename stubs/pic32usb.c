@@ -158,9 +158,8 @@ static size_t rom_size, ram_size;
 static int kind, multicart, dirty;
 static int ram_en, rom_bank, ram_bank, mode, bank_hi, ram_en2;
 
-/* MBC7 serial EEPROM (93Cxx-style, 16-bit words) and accelerometer */
+/* MBC7 serial EEPROM (93Cxx-style, 16-bit words) */
 static int ee_cs, ee_clk, ee_di, ee_do, ee_cmd, ee_count, ee_wen, ee_data, ee_addr, ee_state;
-static int acc_latch, acc_x, acc_y;
 
 static uint8_t rom_byte(uint32_t bank, uint16_t off)
 {
@@ -180,10 +179,9 @@ static void plain_reset(void)
     rom_bank = 1;
     ram_bank = mode = bank_hi = 0;
     ee_cs = ee_clk = ee_di = 0; ee_do = 1; ee_state = 0;
-    acc_latch = 0; acc_x = acc_y = 0x8000;
 }
 
-/* EEPROM word i = ram[2i] (low byte) and ram[2i+1] (high byte), as emulators keep MBC7 saves */
+/* EEPROM word i = ram[2i] (low byte) and ram[2i+1] (high byte) */
 static int ee_words(void) { return (int)ram_size / 2; }
 static void ee_put(int w, int v)
 {
@@ -211,17 +209,12 @@ static void ee_clock(void)
             ee_do = 0; ee_data = ee_get(ee_addr); ee_count = 0; ee_state = 2; break;
         case 1: /* WRITE */
             ee_data = 0; ee_count = 0; ee_state = 3; break;
-        case 3: /* ERASE */
-            if (ee_wen) ee_put(ee_addr, 0xFFFF);
+        case 0: /* EWEN (11xxxxxx) / EWDS (00xxxxxx) */
+            if ((ee_addr >> 6) == 3) ee_wen = 1;
+            else if ((ee_addr >> 6) == 0) ee_wen = 0;
             ee_state = 4; break;
         default:
-            switch (ee_addr >> 6) {
-            case 0: ee_wen = 0; ee_state = 4; break;                 /* EWDS */
-            case 3: ee_wen = 1; ee_state = 4; break;                 /* EWEN */
-            case 2: if (ee_wen) for (int i = 0; i < ee_words(); i++) ee_put(i, 0xFFFF); /* ERAL */
-                    ee_state = 4; break;
-            case 1: ee_data = 0; ee_count = 0; ee_state = 3; ee_addr = -1; break; /* WRAL */
-            }
+            ee_state = 4;
         }
         break;
     case 2:
@@ -232,10 +225,7 @@ static void ee_clock(void)
     case 3:
         ee_data = ee_data << 1 | ee_di;
         if (++ee_count < 16) break;
-        if (ee_wen) {
-            if (ee_addr < 0) for (int i = 0; i < ee_words(); i++) ee_put(i, ee_data);
-            else ee_put(ee_addr, ee_data);
-        }
+        if (ee_wen) ee_put(ee_addr, ee_data);
         ee_state = 4;
         break;
     }
@@ -254,25 +244,14 @@ static void ee_write(uint8_t v)
 static uint8_t mbc7_read(uint16_t addr)
 {
     if (addr >= 0xB000 || !ram_en || !ram_en2) return 0xFF;
-    switch (addr >> 4 & 0xF) {
-    case 2: return acc_x & 0xFF;
-    case 3: return acc_x >> 8;
-    case 4: return acc_y & 0xFF;
-    case 5: return acc_y >> 8;
-    case 6: return 0x00;
-    case 8: return ee_cs << 7 | ee_clk << 6 | ee_di << 1 | ee_do;
-    default: return 0xFF;
-    }
+    if ((addr >> 4 & 0xF) == 8) return ee_cs << 7 | ee_clk << 6 | ee_di << 1 | ee_do;
+    return 0xFF;
 }
 
 static void mbc7_write(uint16_t addr, uint8_t v)
 {
     if (addr >= 0xB000 || !ram_en || !ram_en2) return;
-    switch (addr >> 4 & 0xF) {
-    case 0: if (v == 0x55) { acc_latch = 1; acc_x = acc_y = 0x8000; } break;
-    case 1: if (v == 0xAA && acc_latch) { acc_latch = 0; acc_x = acc_y = 0x81D0; } break;
-    case 8: ee_write(v); break;
-    }
+    if ((addr >> 4 & 0xF) == 8) ee_write(v);
 }
 
 static uint8_t plain_read(uint16_t addr)
