@@ -1,6 +1,6 @@
 /*
  * Stand-in for the PIC32 USB cartridge reader and its DLL (PIC32USB.dll), which can't be had here.
- * It emulates the reader's bus and one Game Boy cartridge; see ../../shared/DEVICE.md and README.md.
+ * It emulates the reader's bus and one Game Boy cartridge; see README.md.
  * This header is shared by the core (pic32usb.c) and the cartridge files (gbm.c, mmm01.c, mbc6.c, flash.c).
  */
 #ifndef CART_H

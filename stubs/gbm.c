@@ -2,7 +2,7 @@
  * Stand-in for the PIC32 USB cartridge reader and its DLL (PIC32USB.dll), which can't be had here.
  * This file: the GB Memory cartridge (*.gbm: 1 MiB flash, 128 KiB SRAM, 256-byte hidden sector,
  * optionally the 16-byte trailer of the program's backup file).  The mapper's command ports and
- * mapping are described in ../../shared/DEVICE.md and README.md ("GB Memory").
+ * mapping are described in README.md ("GB Memory").
  */
 #include <stdlib.h>
 #include <string.h>

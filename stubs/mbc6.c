@@ -1,7 +1,7 @@
 /*
  * Stand-in for the PIC32 USB cartridge reader and its DLL (PIC32USB.dll), which can't be had here.
  * This file emulates an MBC6 cartridge: ROM, 32 KiB RAM and a 1 MiB flash (C2 81) with its hidden sector;
- * see ../../shared/DEVICE.md and README.md (section "MBC6") for the register model chosen.
+ * see README.md (section "MBC6") for the register model chosen.
  */
 #include <stdlib.h>
 #include <string.h>

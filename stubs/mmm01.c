@@ -1,7 +1,7 @@
 /*
  * Stand-in for the PIC32 USB cartridge reader and its DLL (PIC32USB.dll), which can't be had here.
- * This file emulates an MMM01 cartridge (the multicart mapper); see ../../shared/DEVICE.md and
- * README.md (section "MMM01") for the register model chosen.
+ * This file emulates an MMM01 cartridge (the multicart mapper); see README.md
+ * (section "MMM01") for the register model chosen.
  */
 #include <stdlib.h>
 #include <string.h>

@@ -1,6 +1,6 @@
 /*
  * Stand-in for the PIC32 USB cartridge reader and its DLL (PIC32USB.dll), which can't be had here.
- * It emulates the reader's bus and one Game Boy cartridge; see ../../shared/DEVICE.md and README.md.
+ * It emulates the reader's bus and one Game Boy cartridge; see README.md.
  * This file: the six DLL functions, the bus gating, the file helpers and the plain mappers
  * (ROM only, MBC1, MBC2, MBC3, MBC5, MBC7, HuC1, HuC3, Pocket Camera).
  */
@@ -64,11 +64,6 @@ void save_side(const char *path, const char *suffix, const uint8_t *buf, size_t 
     save_file(name, buf, size);
     free(name);
 }
-
-/* The other helpers' cartridges; these fallbacks stand until their files are linked in. */
-__attribute__((weak)) const mapper_t *gbm_init(const char *p, uint8_t *i, size_t s) { (void)p; (void)i; (void)s; return NULL; }
-__attribute__((weak)) const mapper_t *mmm01_init(const char *p, uint8_t *i, size_t s) { (void)p; (void)i; (void)s; return NULL; }
-__attribute__((weak)) const mapper_t *mbc6_init(const char *p, uint8_t *i, size_t s) { (void)p; (void)i; (void)s; return NULL; }
 
 /* ---------- the reader: bus and DLL functions ---------- */
 
