@@ -729,6 +729,7 @@ Partial Public Class Form1
 
         Dim Form1 As New コピー品判定
         Form1.ShowDialog(Me)
+        Form1.Dispose()
 
     End Sub
 
@@ -808,6 +809,7 @@ Partial Public Class Form1
         End If
 
         If ファイルを開く("") = False Then
+            カセット交換ポート設定()
             Exit Sub
         End If
 

@@ -25,6 +25,7 @@ Partial Public Class Form1
         ' The file is opened before any erase command. If it returns False, the cartridge has not
         ' been touched yet.
         If ファイルを開く("") = False Then
+            Call カセット交換ポート設定()
             Exit Sub
         End If
 
@@ -106,6 +107,7 @@ Partial Public Class Form1
         End If
 
         If ファイルを開く("") = False Then
+            Call カセット交換ポート設定()
             Exit Sub
         End If
 

@@ -916,6 +916,7 @@ Partial Public Class Form1
         Dim FRM2 As New ゲームリストプレビュー()
 
         FRM2.ShowDialog(Me)
+        FRM2.Dispose()
 
     End Sub
 

@@ -122,8 +122,10 @@ Partial Public Class Form1
             LIST_MSG("")
 
             ' Selecting the first row raises SelectedIndexChanged, which writes its number into
-            ' the button labels.
-            ListView_GBM_ROM情報.Items(0).Selected = True
+            ' the button labels. A menu whose first entry is the end marker adds no row.
+            If ListView_GBM_ROM情報.Items.Count > 0 Then
+                ListView_GBM_ROM情報.Items(0).Selected = True
+            End If
             ListView_GBM_ROM情報.Select()
 
 

@@ -66,12 +66,15 @@ Public Class GBビットマップ
 
         ' The text is set only after a file was read, so it shows that bitmap data is loaded.
         If TextBox_WIN_BITMAP.Text <> "" Then
+            ' Pixel bytes are read starting at offset 62, so a file shorter than 190 bytes is refused.
+            If WIN_BITMAP_BIN.Length < 62 + 128 Then
+                MsgBox("エラーが発生しました。現在の作業を中止します。", vbCritical, "エラー")
+                Exit Sub
+            End If
             WIN_BITMAP()
             ReDim GB_Bit_iMap(255)
             ReDim GB_BIT_Reverse(255)
             For x As Integer = 0 To 128 - 1
-                ' Pixel bytes are read starting at offset 62, so a file shorter than 190 bytes
-                ' throws here.
                 Dim W_Bit As Byte = WIN_BITMAP_BIN(x + 62)
                 ' Each source byte is stored twice, at the mapped index and at the one after it.
                 GB_Bit_iMap(BITMAP_FILE(x)) = W_Bit

@@ -236,6 +236,8 @@ Public Class コマンドROM読込
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim DATA As Integer
+        If TextBox_MMM01_2000.Text = "" Then : TextBox_MMM01_2000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MMM01_2000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -249,6 +251,8 @@ Public Class コマンドROM読込
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim DATA As Integer
+        If TextBox_MMM01_4000.Text = "" Then : TextBox_MMM01_4000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MMM01_4000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -262,6 +266,8 @@ Public Class コマンドROM読込
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim DATA As Integer
+        If TextBox_MMM01_6000.Text = "" Then : TextBox_MMM01_6000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MMM01_6000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -275,6 +281,8 @@ Public Class コマンドROM読込
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim DATA As Integer
+        If TextBox_MMM01_0000.Text = "" Then : TextBox_MMM01_0000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MMM01_0000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -296,6 +304,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_0400_Click(sender As Object, e As EventArgs) Handles Button_MBC6_0400.Click
         Dim DATA As Integer
+        If TextBox_MBC6_0400.Text = "" Then : TextBox_MBC6_0400.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_0400.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -309,6 +319,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_0800_Click(sender As Object, e As EventArgs) Handles Button_MBC6_0800.Click
         Dim DATA As Integer
+        If TextBox_MBC6_0800.Text = "" Then : TextBox_MBC6_0800.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_0800.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -322,6 +334,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_2000_Click(sender As Object, e As EventArgs) Handles Button_MBC6_2000.Click
         Dim DATA As Integer
+        If TextBox_MBC6_2000.Text = "" Then : TextBox_MBC6_2000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_2000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -335,6 +349,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_2800_Click(sender As Object, e As EventArgs) Handles Button_MBC6_2800.Click
         Dim DATA As Integer
+        If TextBox_MBC6_2800.Text = "" Then : TextBox_MBC6_2800.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_2800.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -348,6 +364,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_3000_Click(sender As Object, e As EventArgs) Handles Button_MBC6_3000.Click
         Dim DATA As Integer
+        If TextBox_MBC6_3000.Text = "" Then : TextBox_MBC6_3000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_3000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -361,6 +379,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_3800_Click(sender As Object, e As EventArgs) Handles Button_MBC6_3800.Click
         Dim DATA As Integer
+        If TextBox_MBC6_3800.Text = "" Then : TextBox_MBC6_3800.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_3800.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -374,6 +394,8 @@ Public Class コマンドROM読込
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button_MBC6_0C00.Click
         Dim DATA As Integer
+        If TextBox_MBC6_0C00.Text = "" Then : TextBox_MBC6_0C00.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_0C00.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -391,6 +413,8 @@ Public Class コマンドROM読込
 
     Private Sub Button_MBC6_1000_Click(sender As Object, e As EventArgs) Handles Button_MBC6_1000.Click
         Dim DATA As Integer
+        If TextBox_MBC6_1000.Text = "" Then : TextBox_MBC6_1000.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_1000.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定
@@ -409,6 +433,8 @@ Public Class コマンドROM読込
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button_MBC6_CMD.Click
         Dim DATA As Integer
+        If TextBox_MBC6_CMD.Text = "" Then : TextBox_MBC6_CMD.Text = "0" : End If
+
         DATA = CInt("&H" & TextBox_MBC6_CMD.Text)
 
         カメレオン入出力ポート設定(&HFF)     '上位7-0番ポートを出力ポートに設定

@@ -130,7 +130,7 @@ Public Class コピー品判定
                 If Double.TryParse(COPY_MENU_YEAR(NUM), result) AndAlso
                 Double.TryParse(COPY_UNITCODE(NUM), result) Then
                     '2007年3月8日書換処理終了
-                    If (Convert.ToInt32(COPY_MENU_YEAR(NUM)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(NUM)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(NUM)) > 2008 Then
+                    If (Convert.ToInt32(COPY_MENU_YEAR(NUM)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(NUM)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(NUM)) > 2007 Then
                         COPY_JUDG(1) = " 書換日：X"
                         CHECK_CNT = 1
                     End If
@@ -248,7 +248,7 @@ ROM_OK:
         If Double.TryParse(COPY_MENU_YEAR(1), result2) AndAlso
         Double.TryParse(COPY_UNITCODE(1), result2) Then
             '2007年3月8日書換処理終了
-            If (Convert.ToInt32(COPY_MENU_YEAR(1)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(1)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(1)) > 2008 Then
+            If (Convert.ToInt32(COPY_MENU_YEAR(1)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(1)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(1)) > 2007 Then
                 COPY_JUDG(1) = " 書換日：X"
                 CHECK_CNT = 1
             End If

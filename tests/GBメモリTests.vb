@@ -85,6 +85,14 @@ Public Class GBメモリTests
         接続(F, 単体)
         実行(F, "Button_ROM情報_Click")
         Assert.Equal({"0", "GAME A", "2", "1", "MBC1", "SRAM"}, 行(F.ListView_GBM_ROM情報, 0))
+        '最初の項目が終わりの印（FF）のメニュー：行は出さず、カートリッジ交換へ進む
+        Dim D As Byte() = File.ReadAllBytes(カートリッジ(True))
+        D(&H1C000) = &HFF
+        切断(F)
+        接続(F, 一時ファイル("e.gbm", D))
+        実行(F, "Button_ROM情報_Click")
+        Assert.Equal(0, F.ListView_GBM_ROM情報.Items.Count)
+        Assert.True(F.Button_GBM_カートリッジ交換.Enabled)
     End Sub
 
     <Fact>
@@ -175,6 +183,12 @@ Public Class GBメモリTests
         System.Text.Encoding.ASCII.GetBytes("01/15/200410:00:00LAW00123", 0, 26, D, &H120054)
         L = 判定(一時ファイル("g.gbm", D))
         Assert.Equal({"1", "GAME A", "01/15/2004", "LAW00123", "正規品です。"}, 行(L, 0))
+        '書換は2007年3月に終わった：2008年の日付は単体でもメニューの項目でもコピー品
+        System.Text.Encoding.ASCII.GetBytes("2008", 0, 4, D, &H12005A)
+        Assert.Equal("コピー品です。 書換日：X", 行(判定(一時ファイル("h.gbm", D)), 0)(4))
+        D = File.ReadAllBytes(カートリッジ(True))
+        System.Text.Encoding.ASCII.GetBytes("01/15/200810:00:00LAW00123", 0, 26, D, &H1C3BF)
+        Assert.Equal("コピー品です。 書換日：X", 行(判定(一時ファイル("i.gbm", D)), 0)(4))
     End Sub
 
     <Fact>

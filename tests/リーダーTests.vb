@@ -179,6 +179,9 @@ Public Class リーダーTests
         接続(F, 一時ファイル("mmm01.gb", ROM))
         D.TextBox_SIZE_ROMREAD.Text = "100"
         D.RadioButton_CMT0B.Checked = True
+        D.TextBox_MMM01_2000.Text = ""
+        実行(D, "Button1_Click")
+        Assert.Equal("0", D.TextBox_MMM01_2000.Text)
         D.TextBox_MMM01_2000.Text = "05"
         実行(D, "Button1_Click")
         D.TextBox_MMM01_0000.Text = "40"
@@ -198,6 +201,11 @@ Public Class リーダーTests
         D.ComboBox_ADDR.SelectedIndex = 1
         実行(D, "Button_ROM読込_Click")
         Assert.Equal(CRC計算(ROM, &H6000, &H60FF), D.Label_R_CRC.Text)
+        '空の欄は0を書く
+        D.TextBox_MBC6_2000.Text = ""
+        実行(D, "Button_MBC6_2000_Click")
+        実行(D, "Button_ROM読込_Click")
+        Assert.Equal(CRC計算(ROM, &H0, &HFF), D.Label_R_CRC.Text)
         D.Close()
     End Sub
 

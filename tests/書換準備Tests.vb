@@ -111,6 +111,10 @@ Public Class 書換準備Tests
         Assert.Equal(&H7F, B(15))
         Assert.Equal(&HFE, B(15 * 16))
         Assert.Equal(&HFF, B(16))
+        '190バイトに足りないBMPは変換せずエラーを出す
+        テスト共通.ドロップ(G, "TextBox_DragDrop", 一時ファイル("s.bmp", New Byte(99) {}))
+        実行(G, "Button_GBビットマップ変換_Click")
+        Assert.Contains("エラーが発生しました。現在の作業を中止します。", 表示メッセージ)
         G.Close()
     End Sub
 
