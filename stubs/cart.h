@@ -38,7 +38,7 @@ typedef struct {
     uint8_t hidden[256];
     uint8_t maker, device;
     int state;           /* command-cycle state, private to flash.c */
-    int mode;            /* 0 array read, else ID / hidden read / hidden program; private to flash.c */
+    int mode;            /* 0 array read, else ID / hidden read; private to flash.c */
 } flash_t;
 uint8_t flash_read(flash_t *f, uint32_t addr);
 void flash_write(flash_t *f, uint32_t addr, uint8_t data);

@@ -7,7 +7,7 @@
 #include <string.h>
 #include "cart.h"
 
-static char *sav_path;
+static char *img_path;
 static uint8_t *rom, *ram;
 static size_t rom_size, ram_size;
 static int dirty;     /* save RAM written since INIT */
@@ -96,7 +96,7 @@ static void mmm01_write(uint16_t addr, uint8_t data)
 static void mmm01_save(void)
 {
     if (dirty)
-        save_side(sav_path, ".sav", ram, ram_size);
+        save_side(img_path, ".sav", ram, ram_size);
 }
 
 static const mapper_t mmm01 = { mmm01_read, mmm01_write, mmm01_reset, mmm01_save };
@@ -116,9 +116,9 @@ const mapper_t *mmm01_init(const char *path, uint8_t *img, size_t size)
     rom = img;
     rom_size = size;
     ram_size = h[0x149] < 6 ? ram_sizes[h[0x149]] : 0;
-    free(sav_path);
+    free(img_path);
     free(ram);
-    sav_path = strdup(path);
+    img_path = strdup(path);
     ram = ram_size ? load_side(path, ".sav", ram_size) : NULL;
     dirty = 0;
     mmm01_reset();
