@@ -82,7 +82,7 @@ Partial Class コマンドROM読込
         Me.RadioButton_CMD8 = New System.Windows.Forms.RadioButton()
         Me.RadioButton_CMD4 = New System.Windows.Forms.RadioButton()
         Me.RadioButton_CMD2 = New System.Windows.Forms.RadioButton()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button_MMM01_2000 = New System.Windows.Forms.Button()
         Me.TextBox_MMM01_2000 = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
@@ -91,10 +91,10 @@ Partial Class コマンドROM読込
         Me.TextBox_MMM01_6000 = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.TextBox_MMM01_0000 = New System.Windows.Forms.TextBox()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
-        Me.Button5 = New System.Windows.Forms.Button()
+        Me.Button_MMM01_4000 = New System.Windows.Forms.Button()
+        Me.Button_MMM01_6000 = New System.Windows.Forms.Button()
+        Me.Button_MMM01_0000 = New System.Windows.Forms.Button()
+        Me.Button_RESET = New System.Windows.Forms.Button()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
         Me.Button_MBC6_CMD = New System.Windows.Forms.Button()
@@ -801,14 +801,14 @@ Partial Class コマンドROM読込
         Me.RadioButton_CMD2.Text = "CMD 02"
         Me.RadioButton_CMD2.UseVisualStyleBackColor = True
         '
-        'Button1
+        'Button_MMM01_2000
         '
-        Me.Button1.Location = New System.Drawing.Point(323, 18)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(56, 23)
-        Me.Button1.TabIndex = 12
-        Me.Button1.Text = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button_MMM01_2000.Location = New System.Drawing.Point(323, 18)
+        Me.Button_MMM01_2000.Name = "Button_MMM01_2000"
+        Me.Button_MMM01_2000.Size = New System.Drawing.Size(56, 23)
+        Me.Button_MMM01_2000.TabIndex = 12
+        Me.Button_MMM01_2000.Text = "Button1"
+        Me.Button_MMM01_2000.UseVisualStyleBackColor = True
         '
         'TextBox_MMM01_2000
         '
@@ -886,54 +886,54 @@ Partial Class コマンドROM読込
         Me.TextBox_MMM01_0000.TabIndex = 13
         Me.TextBox_MMM01_0000.Text = "00"
         '
-        'Button2
+        'Button_MMM01_4000
         '
-        Me.Button2.Location = New System.Drawing.Point(323, 42)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(56, 23)
-        Me.Button2.TabIndex = 12
-        Me.Button2.Text = "Button1"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Button_MMM01_4000.Location = New System.Drawing.Point(323, 42)
+        Me.Button_MMM01_4000.Name = "Button_MMM01_4000"
+        Me.Button_MMM01_4000.Size = New System.Drawing.Size(56, 23)
+        Me.Button_MMM01_4000.TabIndex = 12
+        Me.Button_MMM01_4000.Text = "Button1"
+        Me.Button_MMM01_4000.UseVisualStyleBackColor = True
         '
-        'Button3
+        'Button_MMM01_6000
         '
-        Me.Button3.Location = New System.Drawing.Point(323, 67)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(56, 23)
-        Me.Button3.TabIndex = 12
-        Me.Button3.Text = "Button1"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.Button_MMM01_6000.Location = New System.Drawing.Point(323, 67)
+        Me.Button_MMM01_6000.Name = "Button_MMM01_6000"
+        Me.Button_MMM01_6000.Size = New System.Drawing.Size(56, 23)
+        Me.Button_MMM01_6000.TabIndex = 12
+        Me.Button_MMM01_6000.Text = "Button1"
+        Me.Button_MMM01_6000.UseVisualStyleBackColor = True
         '
-        'Button4
+        'Button_MMM01_0000
         '
-        Me.Button4.Location = New System.Drawing.Point(323, 92)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(56, 23)
-        Me.Button4.TabIndex = 12
-        Me.Button4.Text = "発行"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.Button_MMM01_0000.Location = New System.Drawing.Point(323, 92)
+        Me.Button_MMM01_0000.Name = "Button_MMM01_0000"
+        Me.Button_MMM01_0000.Size = New System.Drawing.Size(56, 23)
+        Me.Button_MMM01_0000.TabIndex = 12
+        Me.Button_MMM01_0000.Text = "発行"
+        Me.Button_MMM01_0000.UseVisualStyleBackColor = True
         '
-        'Button5
+        'Button_RESET
         '
-        Me.Button5.Location = New System.Drawing.Point(12, 18)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(95, 23)
-        Me.Button5.TabIndex = 14
-        Me.Button5.Text = "RESET"
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.Button_RESET.Location = New System.Drawing.Point(12, 18)
+        Me.Button_RESET.Name = "Button_RESET"
+        Me.Button_RESET.Size = New System.Drawing.Size(95, 23)
+        Me.Button_RESET.TabIndex = 14
+        Me.Button_RESET.Text = "RESET"
+        Me.Button_RESET.UseVisualStyleBackColor = True
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Button1)
-        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button_MMM01_2000)
+        Me.GroupBox7.Controls.Add(Me.Button_RESET)
         Me.GroupBox7.Controls.Add(Me.Label14)
         Me.GroupBox7.Controls.Add(Me.TextBox_MMM01_0000)
         Me.GroupBox7.Controls.Add(Me.Label15)
         Me.GroupBox7.Controls.Add(Me.TextBox_MMM01_6000)
-        Me.GroupBox7.Controls.Add(Me.Button2)
-        Me.GroupBox7.Controls.Add(Me.Button4)
+        Me.GroupBox7.Controls.Add(Me.Button_MMM01_4000)
+        Me.GroupBox7.Controls.Add(Me.Button_MMM01_0000)
         Me.GroupBox7.Controls.Add(Me.TextBox_MMM01_4000)
-        Me.GroupBox7.Controls.Add(Me.Button3)
+        Me.GroupBox7.Controls.Add(Me.Button_MMM01_6000)
         Me.GroupBox7.Controls.Add(Me.TextBox_MMM01_2000)
         Me.GroupBox7.Controls.Add(Me.Label16)
         Me.GroupBox7.Controls.Add(Me.Label17)
@@ -1325,7 +1325,7 @@ Partial Class コマンドROM読込
     Friend WithEvents RadioButton_CMD8 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton_CMD4 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton_CMD2 As System.Windows.Forms.RadioButton
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button_MMM01_2000 As System.Windows.Forms.Button
     Friend WithEvents TextBox_MMM01_2000 As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
@@ -1334,10 +1334,10 @@ Partial Class コマンドROM読込
     Friend WithEvents TextBox_MMM01_6000 As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents TextBox_MMM01_0000 As System.Windows.Forms.TextBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button_MMM01_4000 As System.Windows.Forms.Button
+    Friend WithEvents Button_MMM01_6000 As System.Windows.Forms.Button
+    Friend WithEvents Button_MMM01_0000 As System.Windows.Forms.Button
+    Friend WithEvents Button_RESET As System.Windows.Forms.Button
     Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
     Friend WithEvents Button_MBC6_0800 As System.Windows.Forms.Button

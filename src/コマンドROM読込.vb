@@ -3,23 +3,23 @@
 ''' </summary>
 Public Class コマンドROM読込
     Private Sub Button_CMD_2_Click(sender As Object, e As EventArgs) Handles Button_CMD_2.Click
-        Dim Hoge As String = ""
+        Dim CMD_NAME As String = ""
 
         ' The first checked radio wins. If none is checked, nothing is sent and the log line has
         ' an empty name.
         Select Case True
-            Case RadioButton_CMD1.Checked = True : CMD(&H1) : Hoge = "CMD_01"
-            Case RadioButton_CMD2.Checked = True : CMD(&H2) : Hoge = "CMD_02"
-            Case RadioButton_CMD4.Checked = True : CMD(&H4) : Hoge = "CMD_04"
-            Case RadioButton_CMD5.Checked = True : CMD(&H5) : Hoge = "CMD_05"
-            Case RadioButton_CMD8.Checked = True : CMD(&H8) : Hoge = "CMD_08"
-            Case RadioButton_CMD9.Checked = True : CMD_09() : Hoge = "CMD_09"
-            Case RadioButton_CMDA.Checked = True : CMD_0A() : Hoge = "CMD_0A"
-            Case RadioButton_CMD10.Checked = True : CMD(&H10) : Hoge = "CMD_10"
-            Case RadioButton_CMD11.Checked = True : CMD(&H11) : Hoge = "CMD_11"
+            Case RadioButton_CMD1.Checked = True : CMD(&H1) : CMD_NAME = "CMD_01"
+            Case RadioButton_CMD2.Checked = True : CMD(&H2) : CMD_NAME = "CMD_02"
+            Case RadioButton_CMD4.Checked = True : CMD(&H4) : CMD_NAME = "CMD_04"
+            Case RadioButton_CMD5.Checked = True : CMD(&H5) : CMD_NAME = "CMD_05"
+            Case RadioButton_CMD8.Checked = True : CMD(&H8) : CMD_NAME = "CMD_08"
+            Case RadioButton_CMD9.Checked = True : CMD_09() : CMD_NAME = "CMD_09"
+            Case RadioButton_CMDA.Checked = True : CMD_0A() : CMD_NAME = "CMD_0A"
+            Case RadioButton_CMD10.Checked = True : CMD(&H10) : CMD_NAME = "CMD_10"
+            Case RadioButton_CMD11.Checked = True : CMD(&H11) : CMD_NAME = "CMD_11"
         End Select
 
-        LIST_MSG(Hoge & " コマンド発行")
+        LIST_MSG(CMD_NAME & " コマンド発行")
         LIST_MSG("")
     End Sub
 
@@ -147,7 +147,6 @@ Public Class コマンドROM読込
         Dim SIZE As Integer
         Dim AREA As Integer
         Dim CT As Integer
-        Dim Hoge As Integer
         ' An empty size defaults to 100 hex (256 bytes) before clamping.
         If TextBox_SIZE_ROMREAD.Text = "" Then : TextBox_SIZE_ROMREAD.Text = "100" : End If
 
@@ -206,8 +205,8 @@ Public Class コマンドROM読込
             ' least 512 entries. Only the low nibble is kept and the high one is forced to F, e.g.
             ' 3A becomes FA.
             GBM_SRAM_READ_MBC2()
-            For Hoge = 0 To 511
-                ReadData(Hoge) = (ReadData(Hoge) And &HF) + &HF0
+            For I As Integer = 0 To 511
+                ReadData(I) = (ReadData(I) And &HF) + &HF0
             Next
         Else
             ReDim ReadData(SIZE - 1)
@@ -234,7 +233,7 @@ Public Class コマンドROM読込
     ''' The MMM01 registers are written at the top address of each range ($3FFF, $5FFF, $7FFF,
     ''' $1FFF), which all fall inside the ranges named on the labels.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button_MMM01_2000_Click(sender As Object, e As EventArgs) Handles Button_MMM01_2000.Click
         Dim DATA As Integer
         If TextBox_MMM01_2000.Text = "" Then : TextBox_MMM01_2000.Text = "0" : End If
 
@@ -249,7 +248,7 @@ Public Class コマンドROM読込
         LIST_MSG("")
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button_MMM01_4000_Click(sender As Object, e As EventArgs) Handles Button_MMM01_4000.Click
         Dim DATA As Integer
         If TextBox_MMM01_4000.Text = "" Then : TextBox_MMM01_4000.Text = "0" : End If
 
@@ -264,7 +263,7 @@ Public Class コマンドROM読込
         LIST_MSG("")
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button_MMM01_6000_Click(sender As Object, e As EventArgs) Handles Button_MMM01_6000.Click
         Dim DATA As Integer
         If TextBox_MMM01_6000.Text = "" Then : TextBox_MMM01_6000.Text = "0" : End If
 
@@ -279,7 +278,7 @@ Public Class コマンドROM読込
         LIST_MSG("")
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button_MMM01_0000_Click(sender As Object, e As EventArgs) Handles Button_MMM01_0000.Click
         Dim DATA As Integer
         If TextBox_MMM01_0000.Text = "" Then : TextBox_MMM01_0000.Text = "0" : End If
 
@@ -298,7 +297,7 @@ Public Class コマンドROM読込
     ''' RESET only sets the control port to 14; it leaves the I/O port as it was and writes no log
     ''' line.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub Button_RESET_Click(sender As Object, e As EventArgs) Handles Button_RESET.Click
         カメレオン制御ポート設定(14)
     End Sub
 
@@ -392,7 +391,7 @@ Public Class コマンドROM読込
         LIST_MSG("")
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button_MBC6_0C00.Click
+    Private Sub Button_MBC6_0C00_Click(sender As Object, e As EventArgs) Handles Button_MBC6_0C00.Click
         Dim DATA As Integer
         If TextBox_MBC6_0C00.Text = "" Then : TextBox_MBC6_0C00.Text = "0" : End If
 
@@ -431,7 +430,7 @@ Public Class コマンドROM読込
     ''' the typed byte. Before each write, $2000 and $2800 are set again ($2000 to 2, 1, 2; $2800 to
     ''' 8 each time). Keep all nine writes in this order.
     ''' </summary>
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button_MBC6_CMD.Click
+    Private Sub Button_MBC6_CMD_Click(sender As Object, e As EventArgs) Handles Button_MBC6_CMD.Click
         Dim DATA As Integer
         If TextBox_MBC6_CMD.Text = "" Then : TextBox_MBC6_CMD.Text = "0" : End If
 

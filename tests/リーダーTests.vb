@@ -180,14 +180,14 @@ Public Class リーダーTests
         D.TextBox_SIZE_ROMREAD.Text = "100"
         D.RadioButton_CMT0B.Checked = True
         D.TextBox_MMM01_2000.Text = ""
-        実行(D, "Button1_Click")
+        実行(D, "Button_MMM01_2000_Click")
         Assert.Equal("0", D.TextBox_MMM01_2000.Text)
         D.TextBox_MMM01_2000.Text = "05"
-        実行(D, "Button1_Click")
+        実行(D, "Button_MMM01_2000_Click")
         D.TextBox_MMM01_0000.Text = "40"
-        実行(D, "Button4_Click")
+        実行(D, "Button_MMM01_0000_Click")
         For Each 例 In {New With {.ADDR = 1, .位置 = &H14000}, New With {.ADDR = 0, .位置 = &H0}, New With {.ADDR = 0, .位置 = &H38000}}
-            If 例.位置 = &H38000 Then 実行(D, "Button5_Click")
+            If 例.位置 = &H38000 Then 実行(D, "Button_RESET_Click")
             D.ComboBox_ADDR.SelectedIndex = 例.ADDR
             実行(D, "Button_ROM読込_Click")
             Assert.Equal(CRC計算(ROM, 例.位置, 例.位置 + &HFF), D.Label_R_CRC.Text)
