@@ -38,10 +38,10 @@ Public Class コピー品判定
 
         Dim NO(7) As String
         Dim GAME_TITLE(7) As String
-        Dim MAKER_ID(7) As String
-        Dim CARTRIDGE_ID(7) As String
-        Dim COPY_UNITCODE(7) As String
-        Dim COPY_TITLE_ID(7) As String
+        Dim COPY_DATE(7) As String
+        Dim COPY_TIME(7) As String
+        Dim COPY_MONTH(7) As String
+        Dim COPY_DAY(7) As String
         Dim COPY_MENU_YEAR(7) As String
         Dim COPY_SHOP_ALL(7) As String
         Dim COPY_SHOP(7) As String
@@ -82,29 +82,29 @@ Public Class コピー品判定
                     GAME_TITLE(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C013, 44)
                 End If
 
-                'MAKER_ID
+                'COPY_DATE
                 If DATA_FF(ReadData, (NUM * 512) + &H1C1BF, 10) Then
-                    MAKER_ID(NUM) = "(登録なし)"
-                    ' Unit code, title ID and year are cut from the same 10 bytes as MAKER_ID
+                    COPY_DATE(NUM) = "(登録なし)"
+                    ' Month, day and year are cut from the same 10 bytes as COPY_DATE
                     ' (offsets 0, 3 and 6), and are read even when that field is all FF.
-                    COPY_UNITCODE(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 2)
-                    COPY_TITLE_ID(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C2, 2)
+                    COPY_MONTH(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 2)
+                    COPY_DAY(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C2, 2)
                     COPY_MENU_YEAR(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C5, 4)
                 Else
-                    MAKER_ID(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 10)
-                    COPY_UNITCODE(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 2)
-                    COPY_TITLE_ID(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C2, 2)
+                    COPY_DATE(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 10)
+                    COPY_MONTH(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1BF, 2)
+                    COPY_DAY(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C2, 2)
                     COPY_MENU_YEAR(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C5, 4)
                 End If
 
-                'CARTRIDGE_ID
+                'COPY_TIME
                 If DATA_FF(ReadData, (NUM * 512) + &H1C1C9, 8) Then
-                    CARTRIDGE_ID(NUM) = "(登録なし)"
+                    COPY_TIME(NUM) = "(登録なし)"
                 Else
-                    CARTRIDGE_ID(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C9, 8)
+                    COPY_TIME(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1C9, 8)
                 End If
 
-                'CART_TITLE_ID
+                'COPY_SHOP
                 If DATA_FF(ReadData, (NUM * 512) + &H1C1D1, 8) Then
                     COPY_SHOP_ALL(NUM) = "(登録なし)"
                     COPY_SHOP(NUM) = GB_TITLE(ReadData, (NUM * 512) + &H1C1D1, 3)
@@ -128,9 +128,9 @@ Public Class コピー品判定
                 Dim result As Double
                 ' Both parts must parse as numbers; anything else counts as a copy.
                 If Double.TryParse(COPY_MENU_YEAR(NUM), result) AndAlso
-                Double.TryParse(COPY_UNITCODE(NUM), result) Then
+                Double.TryParse(COPY_MONTH(NUM), result) Then
                     '2007年3月8日書換処理終了
-                    If (Convert.ToInt32(COPY_MENU_YEAR(NUM)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(NUM)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(NUM)) > 2007 Then
+                    If (Convert.ToInt32(COPY_MENU_YEAR(NUM)) = 2007 AndAlso Convert.ToInt32(COPY_MONTH(NUM)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(NUM)) > 2007 Then
                         COPY_JUDG(1) = " 書換日：X"
                         CHECK_CNT = 1
                     End If
@@ -160,9 +160,9 @@ Public Class コピー品判定
                     COPY_JUDG(0) = "正規品です。"
                 End If
 
-                ' Columns follow the designer order, so MAKER_ID fills the 書換日 column and the full
+                ' Columns follow the designer order, so COPY_DATE fills the 書換日 column and the full
                 ' shop code fills 書換店.
-                Dim item() As String = {NO(NUM), GAME_TITLE(NUM), MAKER_ID(NUM), COPY_SHOP_ALL(NUM), COPY_JUDG(0)}
+                Dim item() As String = {NO(NUM), GAME_TITLE(NUM), COPY_DATE(NUM), COPY_SHOP_ALL(NUM), COPY_JUDG(0)}
                 Call ListView_コピー判定.Items.Add(New ListViewItem(item))
             Next
 
@@ -203,27 +203,27 @@ ROM_OK:
             GAME_TITLE(1) = GB_TITLE(ReadData, &H28, 44)
         End If
 
-        'MAKER_ID
+        'COPY_DATE
         If DATA_FF(ReadData, &H54, 10) Then
-            MAKER_ID(1) = "(登録なし)"
+            COPY_DATE(1) = "(登録なし)"
         Else
-            MAKER_ID(1) = GB_TITLE(ReadData, &H54, 10)
+            COPY_DATE(1) = GB_TITLE(ReadData, &H54, 10)
         End If
 
-        ' Same relative layout as the slot records: unit at +0, title ID at +3, year at +6 of the
-        ' MAKER_ID field.
-        COPY_UNITCODE(1) = GB_TITLE(ReadData, &H54, 2)
-        COPY_TITLE_ID(1) = GB_TITLE(ReadData, &H57, 2)
+        ' Same relative layout as the slot records: month at +0, day at +3, year at +6 of the
+        ' COPY_DATE field.
+        COPY_MONTH(1) = GB_TITLE(ReadData, &H54, 2)
+        COPY_DAY(1) = GB_TITLE(ReadData, &H57, 2)
         COPY_MENU_YEAR(1) = GB_TITLE(ReadData, &H5A, 4)
 
-        'CARTRIDGE_ID
+        'COPY_TIME
         If DATA_FF(ReadData, &H5E, 8) Then
-            CARTRIDGE_ID(1) = "(登録なし)"
+            COPY_TIME(1) = "(登録なし)"
         Else
-            CARTRIDGE_ID(1) = GB_TITLE(ReadData, &H5E, 8)
+            COPY_TIME(1) = GB_TITLE(ReadData, &H5E, 8)
         End If
 
-        'CART_TITLE_ID
+        'COPY_SHOP
         If DATA_FF(ReadData, &H66, 8) Then
             COPY_SHOP_ALL(1) = "(登録なし)"
         Else
@@ -246,9 +246,9 @@ ROM_OK:
 
         Dim result2 As Double
         If Double.TryParse(COPY_MENU_YEAR(1), result2) AndAlso
-        Double.TryParse(COPY_UNITCODE(1), result2) Then
+        Double.TryParse(COPY_MONTH(1), result2) Then
             '2007年3月8日書換処理終了
-            If (Convert.ToInt32(COPY_MENU_YEAR(1)) = 2007 AndAlso Convert.ToInt32(COPY_UNITCODE(1)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(1)) > 2007 Then
+            If (Convert.ToInt32(COPY_MENU_YEAR(1)) = 2007 AndAlso Convert.ToInt32(COPY_MONTH(1)) >= 3) OrElse Convert.ToInt32(COPY_MENU_YEAR(1)) > 2007 Then
                 COPY_JUDG(1) = " 書換日：X"
                 CHECK_CNT = 1
             End If
@@ -278,7 +278,7 @@ ROM_OK:
             COPY_JUDG(0) = "正規品です。"
         End If
 
-        Dim item2() As String = {"1", GAME_TITLE(1), MAKER_ID(1), COPY_SHOP_ALL(1), COPY_JUDG(0)}
+        Dim item2() As String = {"1", GAME_TITLE(1), COPY_DATE(1), COPY_SHOP_ALL(1), COPY_JUDG(0)}
         Call ListView_コピー判定.Items.Add(New ListViewItem(item2))
 
         ' One row was just added, so row 0 always exists here.
