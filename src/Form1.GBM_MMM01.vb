@@ -54,7 +54,7 @@ Partial Public Class Form1
         Dim RomTitleID_ST() As String
         ReDim RomTitleID_ST(1)
 
-        RomTitleID_ST = CType(GB_ROM_TITLE_ID(ReadData), String())
+        RomTitleID_ST = GB_ROM_TITLE_ID(ReadData)
 
         'マルチメニュー対応(ロゴNGの場合)
         If RomTitleID_ST(0) = "NPMENU" OrElse
@@ -147,7 +147,7 @@ Partial Public Class Form1
             Dim MBC(1) As Integer
             ' This is reached only when the logo sum equals &H1546. Any other sum falls through to
             ' the recognition error at the end.
-            MBC = CType(GB_MBC(ReadData), Integer())
+            MBC = GB_MBC(ReadData)
 
             '拡張マッパーのST変換
             Dim EMBC_ST As String
@@ -327,17 +327,17 @@ Partial Public Class Form1
         Dim RomTitleID_ST() As String
         ReDim RomTitleID_ST(1)
 
-        RomTitleID_ST = CType(GB_ROM_TITLE_ID(ReadData), String())
+        RomTitleID_ST = GB_ROM_TITLE_ID(ReadData)
 
         Dim MBC(1) As Integer
-        MBC = CType(GB_MBC(ReadData), Integer())
+        MBC = GB_MBC(ReadData)
 
         'Rom総容量(1MBage)
         Dim RomSize As Integer = GB_ROM_SIZE(ReadData)
 
         ' H_sum is the expected value that the dump's sum is compared with below.
         Dim H_sum As Integer = GB_HEAD_SUM()
-        Dim HEAD As String = GB_HRAD()
+        Dim HEAD As String = GB_HEAD()
         '吸い出し開始
         LIST_MSG("ROM：[No." & CStr(selectNo) & "] 吸い出し開始")
         LIST_COLOR(Color.Blue)
@@ -437,10 +437,10 @@ Partial Public Class Form1
         Dim RomTitleID_ST() As String
         ReDim RomTitleID_ST(1)
 
-        RomTitleID_ST = CType(GB_ROM_TITLE_ID(ReadData), String())
+        RomTitleID_ST = GB_ROM_TITLE_ID(ReadData)
 
         Dim MBC(1) As Integer
-        MBC = CType(GB_MBC(ReadData), Integer())
+        MBC = GB_MBC(ReadData)
 
         'セーブデータ拡張デバイス名(MBC2はRAM内蔵)
         Dim ROM_RAM_NAME As String
@@ -600,11 +600,11 @@ Partial Public Class Form1
         Dim RomTitleID_ST() As String
         ReDim RomTitleID_ST(1)
 
-        RomTitleID_ST = CType(GB_ROM_TITLE_ID(ReadData), String())
+        RomTitleID_ST = GB_ROM_TITLE_ID(ReadData)
 
         'セーブマッパー検索
         Dim MBC(1) As Integer
-        MBC = CType(GB_MBC(ReadData), Integer())
+        MBC = GB_MBC(ReadData)
 
         'セーブデータ拡張デバイス名(MBC2はRAM内蔵)
         Dim ROM_RAM_NAME As String
@@ -755,12 +755,12 @@ Partial Public Class Form1
         End If
 
         Dim MBC(1) As Integer
-        MBC = CType(GB_MBC(ReadData), Integer())
+        MBC = GB_MBC(ReadData)
 
         'MMM01
         If MBC(0) = 10 Then
             Dim RomTitleID_ST(1) As String
-            RomTitleID_ST = CType(GB_ROM_TITLE_ID(ReadData), String())
+            RomTitleID_ST = GB_ROM_TITLE_ID(ReadData)
             'ROMタイトル
             MMM01_ROM_TITLE = RomTitleID_ST(0)
 
@@ -786,11 +786,9 @@ Partial Public Class Form1
             Dim Sav_Size As Integer = GB_SRAM_SIZE(ReadData)
             MMM01_RAM_SIZE = Sav_Size
 
-            Dim Head_Sum As Integer = GB_HEAD_SUM()
-            MMM01_HEAD_SUM = Head_Sum
+            MMM01_HEAD_SUM = GB_HEAD_SUM()
 
-            Dim Ext_ST As String = GB_HRAD()
-            MMM01_拡張子 = Ext_ST
+            MMM01_拡張子 = GB_HEAD()
 
             Label_MMM01_TITLE.Text = RomTitleID_ST(0)
             Label_MMM01_CHIP.Text = "ROM + MMM01" & SAV_ChipST

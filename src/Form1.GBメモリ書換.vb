@@ -122,7 +122,7 @@ Partial Public Class Form1
         br.Close()
         bf.Close()
 
-        file_read = CType(ROM_FILE, Object)
+        file_read = ROM_FILE
 
     End Function
 
@@ -204,20 +204,20 @@ Partial Public Class Form1
             Label_BBLOCK(INDEX).Text = 1
             Hidden_Sector(INDEX, 2) = 1
         Else
-            Dim SRAM_SIME As Integer = GB_SRAM_SIZE(ROM_FILE)
-            Dim SRAM_SIME_SIZE As Integer
-            If SRAM_SIME = 0 Then
+            Dim SRAM_SIZE_K As Integer = GB_SRAM_SIZE(ROM_FILE)
+            Dim SRAM_SIZE_SIZE As Integer
+            If SRAM_SIZE_K = 0 Then
                 Label_BBLOCK(INDEX).Text = 0
-                SRAM_SIME_SIZE = 0
-            ElseIf SRAM_SIME > 0 AndAlso SRAM_SIME < &H2000 Then
+                SRAM_SIZE_SIZE = 0
+            ElseIf SRAM_SIZE_K > 0 AndAlso SRAM_SIZE_K < &H2000 Then
                 Label_BBLOCK(INDEX).Text = 1
-                SRAM_SIME_SIZE = 1
+                SRAM_SIZE_SIZE = 1
             Else
-                Label_BBLOCK(INDEX).Text = SRAM_SIME / &H2000
-                SRAM_SIME_SIZE = SRAM_SIME / &H2000
+                Label_BBLOCK(INDEX).Text = SRAM_SIZE_K / &H2000
+                SRAM_SIZE_SIZE = SRAM_SIZE_K / &H2000
             End If
 
-            Hidden_Sector(INDEX, 2) = SRAM_SIME_SIZE
+            Hidden_Sector(INDEX, 2) = SRAM_SIZE_SIZE
 
         End If
 
@@ -905,7 +905,7 @@ Partial Public Class Form1
             BTODAY_DATA(J) = Convert.ToInt32(HBTODAY(J)) + 48
         Next
 
-        HL_DATA = CType(BTODAY_DATA, Object)
+        HL_DATA = BTODAY_DATA
 
     End Function
 

@@ -11,7 +11,7 @@ Partial Public Class Form1
 
         If MsgBox("既に書込んである全データを削除してから書込みを行います。" & vbCrLf & _
                  "バックアップがお済でない場合は、バックアップ(読込)を先にしてください。" & vbCrLf & vbCrLf & _
-                 "書込みを開始しますか？", CInt(MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical), "FLASH書込開始") = MsgBoxResult.No Then
+                 "書込みを開始しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical, "FLASH書込開始") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -148,18 +148,18 @@ Partial Public Class Form1
         My.Application.DoEvents()
 
         GBM_SRAM_READ(その他の設定(0), SetSramSize, True)
-        Dim CRC_AEG As String = CRC計算(ReadData, 0, ReadData.Length - 1)
+        Dim SRAM_CRC2 As String = CRC計算(ReadData, 0, ReadData.Length - 1)
 
         ' The dump shows the second read.
         If CheckBox_GBD_DUMP.Checked = True Then
             ダンプ表示2(0, SetSramSize)
         End If
 
-        Label_GBD_R_CRC.Text = CRC_AEG
+        Label_GBD_R_CRC.Text = SRAM_CRC2
 
         Dim Read_Error As Boolean
 
-        If SRAM_CRC = CRC_AEG Then
+        If SRAM_CRC = SRAM_CRC2 Then
             LIST_MSG("セーブデータ：読込状況 [読込OK 1回目と2回目のCRC32一致]")
             Read_Error = False
         Else
@@ -325,7 +325,7 @@ Partial Public Class Form1
 
         ' Element 0 is the mapper code and element 1 the save type (1=EEPROM, 2=SRAM, 3=MBC2
         ' built-in RAM).
-        GB_MBC_TMP = DirectCast(GB_MBC(ReadData), Integer())
+        GB_MBC_TMP = GB_MBC(ReadData)
 
         ' Only these mapper codes are handled on this tab. 6, &HA and 20 move to another tab, and
         ' 50 and any other code are reported as unsupported.
@@ -343,7 +343,7 @@ Partial Public Class Form1
 
             ReDim TITLE_ID(1)
 
-            TITLE_ID = DirectCast(GB_ROM_TITLE_ID(ReadData), String())
+            TITLE_ID = GB_ROM_TITLE_ID(ReadData)
 
             MBC17_ROM_TITLE = TITLE_ID(0)
 
@@ -387,7 +387,7 @@ Partial Public Class Form1
 
             MBC17_HEAD_SUM = GB_HEAD_SUM()
 
-            MBC17_拡張子 = GB_HRAD()
+            MBC17_拡張子 = GB_HEAD()
 
             Label_MBC17_TITLE.Text = TITLE_ID(0)
 
@@ -652,7 +652,7 @@ Partial Public Class Form1
 
         Dim SetSramSize As Integer
         Dim SRAM_CRC As String
-        Dim CRC_AEG As String
+        Dim SRAM_CRC2 As String
 
         ' With no save memory there is nothing to read, and the handler leaves before the buttons
         ' are disabled.
@@ -722,7 +722,7 @@ Partial Public Class Form1
                 i += 1
             Loop Until i = &H1FF + 1
 
-            CRC_AEG = CRC計算(ReadData, 0, ReadData.Length - 1)
+            SRAM_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
 
         ElseIf MBC17_MBC = 7 Then
             LIST_MSG("セーブデータ：読込中(1回目)")
@@ -738,7 +738,7 @@ Partial Public Class Form1
 
             GB_EEP_READ(SetSramSize)
 
-            CRC_AEG = CRC計算(ReadData, 0, ReadData.Length - 1)
+            SRAM_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
 
         Else
             LIST_MSG("セーブデータ：読込中(1回目)")
@@ -752,7 +752,7 @@ Partial Public Class Form1
             My.Application.DoEvents()
 
             GBM_SRAM_READ(MBC17_MBC, SetSramSize, True)
-            CRC_AEG = CRC計算(ReadData, 0, ReadData.Length - 1)
+            SRAM_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
 
         End If
 
@@ -760,11 +760,11 @@ Partial Public Class Form1
             ダンプ表示2(0, SetSramSize)
         End If
 
-        Label_MBC17_R_CRC.Text = CRC_AEG
+        Label_MBC17_R_CRC.Text = SRAM_CRC2
 
         Dim Read_Error As Boolean
 
-        If SRAM_CRC = CRC_AEG Then
+        If SRAM_CRC = SRAM_CRC2 Then
             LIST_MSG("セーブデータ：読込状況 [読込OK 1回目と2回目のCRC32一致]")
             Read_Error = False
         Else

@@ -72,14 +72,14 @@ Partial Public Class Form1
         LIST_COLOR(Color.Blue)
         LIST_MSG("")
 
-        ' 6 is the Yes result of MsgBox. The default is 6, so a matching sum saves without asking,
-        ' and only a mismatch prompts.
-        Dim msgR As Integer = 6
+        ' The default is vbYes, so a matching sum saves without asking, and only a mismatch
+        ' prompts.
+        Dim msgR As Integer = vbYes
         If NS = True Then
             msgR = MsgBox("サム不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbExclamation, "サム不一致")
         End If
 
-        If msgR = 6 Then
+        If msgR = vbYes Then
             ' The radio button picks which layout is saved. DAT_C has the header block first and
             ' DAT_D has it last. Only the file name prefix marks which one was chosen.
             If RadioButton_HEAD_F.Checked = True Then
@@ -153,11 +153,11 @@ Partial Public Class Form1
         LIST_MSG("")
 
         If CheckBox_MMM01_保存.Checked = True Then
-            Dim msgR As Integer = 6
+            Dim msgR As Integer = vbYes
             If crcNS = True Then
                 msgR = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbExclamation, "CRC32不一致")
             End If
-            If msgR = 6 Then
+            If msgR = vbYes Then
                 ファイル保存(ReadData, MMM01_ROM_TITLE, "SAVファイル|*.sav")
             End If
         End If
@@ -289,24 +289,21 @@ Partial Public Class Form1
                 MBC6_RAM_TYPE = ""
             End If
 
-            ' GB_ROM_SIZE and GB_SRAM_SIZE give byte counts despite the Kb names. The labels below
-            ' divide them by 1024.
-            Dim RomKb As Integer = GB_ROM_SIZE(ReadData)
-            MBC6_ROM_SIZE = RomKb
+            ' GB_ROM_SIZE and GB_SRAM_SIZE give byte counts. The labels below divide them by 1024.
+            Dim RomSize As Integer = GB_ROM_SIZE(ReadData)
+            MBC6_ROM_SIZE = RomSize
 
-            Dim RamKb As Integer = GB_SRAM_SIZE(ReadData)
-            MBC6_RAM_SIZE = RamKb
+            Dim RamSize As Integer = GB_SRAM_SIZE(ReadData)
+            MBC6_RAM_SIZE = RamSize
 
-            Dim HS1 As Integer = GB_HEAD_SUM()
-            MBC6_HEAD_SUM = HS1
+            MBC6_HEAD_SUM = GB_HEAD_SUM()
 
-            Dim H1 As String = GB_HRAD()
-            MBC6_拡張子 = H1
+            MBC6_拡張子 = GB_HEAD()
 
             Label_MBC6_TITLE.Text = TiR(0)
             Label_MBC6_CHIP.Text = "ROM+MBC6+SRAM+FLASH"
-            Label_MBC6_ROMSIZE.Text = RomKb / 1024 & "Kbyte"
-            Label_MBC6_RAMSIZE.Text = RamKb / 1024 & "Kbyte"
+            Label_MBC6_ROMSIZE.Text = RomSize / 1024 & "Kbyte"
+            Label_MBC6_RAMSIZE.Text = RamSize / 1024 & "Kbyte"
             ' The flash size is fixed and matches FL_SIZE in the flash read.
             Label_MBC6_FLASHSIZE.Text = "1024" & "Kbyte"
             LIST_MSG("カートリッジ認識ＯＫ")
@@ -420,11 +417,11 @@ Partial Public Class Form1
         LIST_COLOR(Color.Blue)
         LIST_MSG("")
 
-        Dim msgR As Integer = 6
+        Dim msgR As Integer = vbYes
         If NS = True Then
             msgR = MsgBox("サム不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbExclamation, "サム不一致")
         End If
-        If msgR = 6 Then
+        If msgR = vbYes Then
             ファイル保存(ReadData, MBC6_ROM_TITLE, "GBファイル|*." & MBC6_拡張子)
         End If
 
@@ -486,11 +483,11 @@ Partial Public Class Form1
         LIST_MSG("")
 
         If CheckBox_MBC6_保存.Checked = True Then
-            Dim msgR As Integer = 6
+            Dim msgR As Integer = vbYes
             If crcNS = True Then
                 msgR = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbExclamation, "CRC32不一致")
             End If
-            If msgR = 6 Then
+            If msgR = vbYes Then
                 ファイル保存(ReadData, MBC6_ROM_TITLE, "SAVファイル|*.sav")
             End If
         End If
@@ -626,12 +623,12 @@ Partial Public Class Form1
         LIST_COLOR(Color.Blue)
         LIST_MSG("")
 
-        Dim msgR As Integer = 6
+        Dim msgR As Integer = vbYes
         If crcNS = True Then
             msgR = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbExclamation, "CRC32不一致")
         End If
 
-        If msgR = 6 Then
+        If msgR = vbYes Then
             ファイル保存(ReadData, MBC6_ROM_TITLE, "FLAファイル|*.fla")
         End If
 

@@ -65,9 +65,7 @@ Partial Public Class Form1
         Application.DoEvents()
 
         Dim CRC As String
-        Dim CHIP As Integer
-        CHIP = 255
-        Call カメレオン入出力ポート設定(CHIP) '出力
+        Call カメレオン入出力ポート設定(255) '出力
 
         Call カメレオン制御ポート設定(15) '/MR,/CSxxを解除し、FLASHアクセス
 
@@ -149,10 +147,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub デバッグ_MBC6フラッシュ隠しセクター読込_Click(sender As Object, e As EventArgs) Handles デバッグ_MBC6フラッシュ隠しセクター読込.Click
-        Dim CHIP As Integer
-        CHIP = 255
-
-        Call カメレオン入出力ポート設定(CHIP) '出力
+        Call カメレオン入出力ポート設定(255) '出力
         Call カメレオン制御ポート設定(14) '/FL,/REGにHを出力
 
         Call MBC6_FL_DEVICE()
@@ -176,10 +171,7 @@ Partial Public Class Form1
         Call LIST_MSG("")
     End Sub
     Private Sub デバッグ_MBC6フラッシュ隠しセクターイレース_Click(sender As Object, e As EventArgs) Handles デバッグ_MBC6フラッシュ隠しセクターイレース.Click
-        Dim CHIP As Integer
-        CHIP = 255
-
-        Call カメレオン入出力ポート設定(CHIP) '出力
+        Call カメレオン入出力ポート設定(255) '出力
         Call カメレオン制御ポート設定(14) '/FL,/REGにHを出力
 
         Call MBC6_FL_DEVICE()
@@ -203,10 +195,7 @@ Partial Public Class Form1
     End Sub
     Private Sub デバッグ_MBC6フラッシュ隠しセクター書込み_Click(sender As Object, e As EventArgs) Handles デバッグ_MBC6フラッシュ隠しセクター書込み.Click
         Dim CRC1, CRC2 As String
-        Dim CHIP As Integer
-        CHIP = 255
-
-        Call カメレオン入出力ポート設定(CHIP) '出力
+        Call カメレオン入出力ポート設定(255) '出力
         Call カメレオン制御ポート設定(14) '/FL,/REGにHを出力
 
         Call MBC6_FL_DEVICE()

@@ -226,9 +226,7 @@ Partial Public Class Form1
 
 
         カメレオン初期設定()
-        Dim port1 As Integer
-        port1 = &HF1
-        カメレオン入出力ポート設定(port1)
+        カメレオン入出力ポート設定(&HF1)
 
     End Sub
 
@@ -294,7 +292,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ログクリアToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ログクリアToolStripMenuItem.Click
+    Private Sub ログクリアToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ログクリアToolStripMenuItem.Click
         ListView1.Items.Clear()
     End Sub
 
@@ -671,7 +669,6 @@ Partial Public Class Form1
         プログレスバー設定1(0, (SZ128KB * 2) - 1)
 
         Dim CheckCRC(1) As String
-        Dim ROM_IMAGE1(SZ128KB - 1) As Byte
 
         ' The menu is read twice and compared. The file saved is ReadData from the second pass.
         For i = 0 To 1
@@ -680,13 +677,10 @@ Partial Public Class Form1
             CMD(8)
             GBM_ROM_READ(SZ128KB)
 
-            Array.Copy(ReadData, 0, ROM_IMAGE1, 0, SZ128KB)
-
             プログレスバー設定2(SZ128KB)
 
             CheckCRC(i) = CRC計算(ReadData, 0, ReadData.Length - 1)
             FLASH_RESET_CMD()
-            ROM_IMAGE1 = New Byte(SZ128KB - 1) {}
         Next
 
 
@@ -727,9 +721,9 @@ Partial Public Class Form1
 
     Private Sub GBメモリコピー品判定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBメモリコピー品判定ToolStripMenuItem.Click
 
-        Dim Form1 As New コピー品判定
-        Form1.ShowDialog(Me)
-        Form1.Dispose()
+        Dim FRM As New コピー品判定
+        FRM.ShowDialog(Me)
+        FRM.Dispose()
 
     End Sub
 

@@ -125,7 +125,7 @@ Module Module_ヘッダ
     End Function
 
     '拡張子 カラー対応($0143のbit7)はgbc
-    Function GB_HRAD() As String
+    Function GB_HEAD() As String
         If (ReadData(&H143) And &H80) <> 0 Then
             Return "gbc"
         End If

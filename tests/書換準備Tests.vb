@@ -132,7 +132,7 @@ Public Class 書換準備Tests
         ReadData = ROM作成(&H22, 1, 0, "T")
         Assert.Equal(New Integer() {7, 1}, GB_MBC(ReadData))
         Assert.Equal(GB_HEAD_SUM(), GB_SUM_CLC())
-        Assert.Equal("gb", GB_HRAD())
+        Assert.Equal("gb", GB_HEAD())
         Assert.Equal("ＡＢ　あいう", GB_TITLE(System.Text.Encoding.GetEncoding(932).GetBytes("ＡＢ　あいう  "), 0, 14))
     End Sub
 
