@@ -7,7 +7,7 @@ Module Module_GB
     Const ROMバンク As Integer = &H4000
     Const RAMバンク As Integer = &H2000
 
-#Region "バス操作"
+#Region "進捗表示"
 
     '吸い出しの進み具合をログの最終行に（呼び出し側が最後に削除する）
     Sub 進捗行(ByVal 済 As Integer, ByVal 全体 As Integer)
